@@ -1,0 +1,20 @@
+Imports Xunit
+
+Public Class StartTests
+    ''' <summary>
+    ''' The argument B=batch;mode names the engine in the window title and the title label, and
+    ''' Load starts the first pass, which here meets no data layer and logs its error line.
+    ''' </summary>
+    <Theory>
+    <InlineData("B=3;1", "ActiveTrack|API engine 3 (SCANS)")>
+    <InlineData("B=x", "ActiveTrack|API engine 0 (ALARMS)")>
+    Sub StartNamesTheEngineAndStartsTheFirstPass(Argument As String, Title As String)
+        Dim Settings As New Dictionary(Of String, String) From {{"Procedures_SiloService_SiloFunctions", "http://localhost:50739/SiloFunctions.asmx"}}
+        Using Program = StartProgram(Argument, Settings)
+            Assert.NotNull(Program.WaitFor("Error 8091: "))
+            Dim Windows = WindowNames()
+            Assert.Contains("""" & Title & """: ()  761x320", Windows)
+            Assert.Contains("""" & Title & """: ()  456x13", Windows)
+        End Using
+    End Sub
+End Class
