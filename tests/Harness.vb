@@ -67,3 +67,68 @@ Module Harness
         End Using
     End Function
 End Module
+
+''' <summary>
+''' The SiloFunctions stand-in, started once for all tests on the address of the program's settings,
+''' with a new database file; the tests put their rows in place and read the results directly.
+''' </summary>
+Public Class DataLayer
+    Implements IDisposable
+    Public ReadOnly Database As String = Path.Combine(Path.GetTempPath(), "activeapi-tests-" & Guid.NewGuid().ToString("N") & ".db")
+    Private ReadOnly Service As Running
+
+    Public Sub New()
+        Service = New Running("SiloService.exe", """" & Database & """")
+        If Service.WaitFor("stand-in on") Is Nothing Then Throw New InvalidOperationException(String.Join(vbLf, Service.Lines))
+    End Sub
+
+    ''' <summary>Empties the tables, so that each test starts from its own rows.</summary>
+    Public Sub Reset()
+        Execute("DELETE FROM API; DELETE FROM APIBuffer; DELETE FROM Assets; DELETE FROM ImportClientCodes")
+    End Sub
+
+    Public Sub Execute(SQL As String, ParamArray Values As Object())
+        Using Connection = Open(), Command = Prepare(Connection, SQL, Values)
+            Command.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>The rows of a query, each as a dictionary from column name to value.</summary>
+    Public Function Rows(SQL As String, ParamArray Values As Object()) As List(Of Dictionary(Of String, Object))
+        Dim Result As New List(Of Dictionary(Of String, Object))
+        Using Connection = Open(), Command = Prepare(Connection, SQL, Values), Reader = Command.ExecuteReader()
+            While Reader.Read()
+                Dim Row As New Dictionary(Of String, Object)
+                For Index = 0 To Reader.FieldCount - 1
+                    Row(Reader.GetName(Index)) = Reader.GetValue(Index)
+                Next
+                Result.Add(Row)
+            End While
+        End Using
+        Return Result
+    End Function
+
+    Private Function Open() As Mono.Data.Sqlite.SqliteConnection
+        Dim Connection As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Database & ";Version=3")
+        Connection.Open()
+        Return Connection
+    End Function
+
+    Private Function Prepare(Connection As Mono.Data.Sqlite.SqliteConnection, SQL As String, Values As Object()) As Mono.Data.Sqlite.SqliteCommand
+        Dim Command As New Mono.Data.Sqlite.SqliteCommand(SQL, Connection)
+        For Index = 0 To Values.Length - 1
+            Command.Parameters.AddWithValue("@p" & Index, Values(Index))
+        Next
+        Return Command
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Service.Dispose()
+        File.Delete(Database)
+    End Sub
+End Class
+
+<Xunit.CollectionDefinition("Stand-ins")>
+Public Class StandInsCollection
+    Implements Xunit.ICollectionFixture(Of DataLayer)
+End Class

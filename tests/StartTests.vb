@@ -1,5 +1,6 @@
 Imports Xunit
 
+<Collection("Stand-ins")>
 Public Class StartTests
     ''' <summary>
     ''' The argument B=batch;mode names the engine in the window title and the title label, and
