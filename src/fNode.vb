@@ -386,7 +386,7 @@ Public Class fNode
         ' Tenants. A site needs its client first, and an asset needs its site. Each id is read
         ' back after its insert so that the next step can use it.
         Try
-            Dim options As New RestClientOptions("https://api.app2.active-view.eu") With {.MaxTimeout = 30000}
+            Dim options As New RestClientOptions(My.Settings.APIServer) With {.MaxTimeout = 30000}
             Dim restClient As New RestClient(options)
             Dim request As New RestRequest("/api/v1/api-proxy-service/api/registry/site/list?clientId=" & ClientCode)
             Dim StartCheck As Date = DateAdd(DateInterval.Hour, -24, Now)
@@ -554,7 +554,7 @@ Public Class fNode
     Private Async Function DeviceCalls(ClientCode As String, APIKey As String, SecretKey As String, IDKey As Double) As Task
         Try
             Dim sites As String = ""
-            Dim options As New RestClientOptions("https://api.app2.active-view.eu") With {.MaxTimeout = 30000}
+            Dim options As New RestClientOptions(My.Settings.APIServer) With {.MaxTimeout = 30000}
             Dim client As New RestClient(options)
             Dim request As New RestRequest("/api/v1/api-proxy-service/api/registry/device/list?clientId=" & ClientCode)
             request.AddHeader("X-API-KEY", APIKey)
@@ -632,7 +632,7 @@ Public Class fNode
     ''' </summary>
     Private Async Function RouteCalls(ClientCode As String, APIKey As String, SecretKey As String, IDKey As Double) As Task
         Try
-            Dim options As New RestClientOptions("https://api.app2.active-view.eu") With {.MaxTimeout = 30000}
+            Dim options As New RestClientOptions(My.Settings.APIServer) With {.MaxTimeout = 30000}
             Dim client As New RestClient(options)
             Dim request As New RestRequest("/api/v1/api-proxy-service/api/registry/route/list?clientId=" & ClientCode)
             request.AddHeader("X-API-KEY", APIKey)
@@ -783,7 +783,7 @@ Public Class fNode
             ' long work on the UI thread.
             Application.DoEvents()
 
-            Dim options As New RestClientOptions("https://api.app2.active-view.eu") With {.MaxTimeout = 30000}
+            Dim options As New RestClientOptions(My.Settings.APIServer) With {.MaxTimeout = 30000}
             Dim client As New RestClient(options)
             Dim Request1 As New RestRequest("/api/v1/api-proxy-service/api/report/patrol?eventRangeStart=" & StartSearch & "&eventRangeEnd=" & EndSearch & "&clientId=" & ClientCode)
             Request1.AddHeader("X-API-KEY", APIKey)
@@ -1017,7 +1017,7 @@ Public Class fNode
     ''' </summary>
     Private Async Function TagCalls(ClientCode As String, APIKey As String, SecretKey As String, IDKey As Double) As Task
         Try
-            Dim options As New RestClientOptions("https://api.app2.active-view.eu") With {.MaxTimeout = 30000}
+            Dim options As New RestClientOptions(My.Settings.APIServer) With {.MaxTimeout = 30000}
             Dim client As New RestClient(options)
             Dim request As New RestRequest("/api/v1/api-proxy-service/api/registry/tag/list?clientId=" & ClientCode)
             request.AddHeader("X-API-KEY", APIKey)
@@ -1118,7 +1118,7 @@ Public Class fNode
 
             ExecuteCommand("Update API SET CycleStarted = GETDATE() WHERE IDKey = " & IDKey)
 
-            Dim options As New RestClientOptions("https://api.app2.active-view.eu") With {.MaxTimeout = 30000}
+            Dim options As New RestClientOptions(My.Settings.APIServer) With {.MaxTimeout = 30000}
             Dim client As New RestClient(options)
             Dim Request1 As New RestRequest("/api/v1/api-proxy-service/api/report/eventAlarm?eventRangeStart=" & StartSearch & "&eventRangeEnd=" & EndSearch & "&clientId=" & ClientCode & "&sourceNames=" & sourceNames)
             Request1.AddHeader("X-API-KEY", APIKey)
@@ -1194,8 +1194,8 @@ Public Class fNode
                             CreationTime = CreationTime.Replace("Z", "")
                             Dim CreationDate As DateTime = CreationTime
                             CreationDate = DateAdd(DateInterval.Hour, 2, CreationDate)
-                            APIStatus = CreationTime.Replace("T", " ")
-                            APIStatus = CreationTime.Replace("Z", "")
+                            APIStatus = APIStatus.Replace("T", " ")
+                            APIStatus = APIStatus.Replace("Z", "")
                             Dim ReceivedDate As DateTime = APIStatus
                             ReceivedDate = DateAdd(DateInterval.Hour, 2, ReceivedDate)
 
@@ -1541,7 +1541,7 @@ Public Class fNode
             Application.DoEvents()
 
             ' MaxTimeout is in milliseconds, so 30000 allows each request 30 seconds.
-            Dim options As New RestClientOptions("https://api.app2.active-view.eu") With {.MaxTimeout = 30000}
+            Dim options As New RestClientOptions(My.Settings.APIServer) With {.MaxTimeout = 30000}
             Dim client As New RestClient(options)
             Dim Request1 As New RestRequest("/api/v1/api-proxy-service/api/report/eventAlarm?eventRangeStart=" & StartSearch & "&eventRangeEnd=" & EndSearch & "&clientId=" & ClientCode & "&sourceNames=" & sourceNames)
             Request1.AddHeader("X-API-KEY", APIKey)
@@ -1637,8 +1637,8 @@ Public Class fNode
                             CreationTime = CreationTime.Replace("Z", "")
                             Dim CreationDate As DateTime = CreationTime
                             CreationDate = DateAdd(DateInterval.Hour, 2, CreationDate)
-                            APIStatus = CreationTime.Replace("T", " ")
-                            APIStatus = CreationTime.Replace("Z", "")
+                            APIStatus = APIStatus.Replace("T", " ")
+                            APIStatus = APIStatus.Replace("Z", "")
                             Dim ReceivedDate As DateTime = APIStatus
                             ReceivedDate = DateAdd(DateInterval.Hour, 2, ReceivedDate)
 

@@ -11,7 +11,8 @@ Module Harness
         Public ReadOnly Lines As New ConcurrentQueue(Of String)
         Private ReadOnly Process As Process
 
-        Public Sub New(Exe As String, Arguments As String, Optional Environment As Dictionary(Of String, String) = Nothing)
+        ''' <summary>OnLine, when given, is called with each printed line as it comes.</summary>
+        Public Sub New(Exe As String, Arguments As String, Optional Environment As Dictionary(Of String, String) = Nothing, Optional OnLine As Action(Of String) = Nothing)
             Dim Info As New ProcessStartInfo("mono", """" & Path.Combine(Bin, Exe) & """ " & Arguments) With {
                 .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True, .WorkingDirectory = Bin}
             If Environment IsNot Nothing Then
@@ -20,7 +21,11 @@ Module Harness
                 Next
             End If
             Process = New Process With {.StartInfo = Info}
-            AddHandler Process.OutputDataReceived, Sub(s, e) If e.Data IsNot Nothing Then Lines.Enqueue(e.Data)
+            AddHandler Process.OutputDataReceived, Sub(s, e)
+                                                       If e.Data Is Nothing Then Return
+                                                       Lines.Enqueue(e.Data)
+                                                       OnLine?.Invoke(e.Data)
+                                                   End Sub
             AddHandler Process.ErrorDataReceived, Sub(s, e) If e.Data IsNot Nothing Then Lines.Enqueue(e.Data)
             Process.Start()
             Process.BeginOutputReadLine()
@@ -44,17 +49,49 @@ Module Harness
     End Class
 
     ''' <summary>
-    ''' Starts ActiveAPI.exe with its settings in ActiveAPI.exe.config set as given, and its log
-    ''' (Feedback's copy to the debug output) printed to standard output.
+    ''' Starts ActiveAPI.exe pointed through ActiveAPI.exe.config at the data layer and events API
+    ''' given, with its log (Feedback's copy to the debug output) printed to standard output.
     ''' </summary>
-    Public Function StartProgram(Arguments As String, Settings As Dictionary(Of String, String)) As Running
+    Public Function StartProgram(Arguments As String, Optional SiloService As String = "http://localhost:50731/SiloFunctions.asmx",
+                                 Optional APIServer As String = "http://localhost:50732", Optional OnLine As Action(Of String) = Nothing) As Running
         Dim ConfigFile = Path.Combine(Bin, "ActiveAPI.exe.config")
         Dim Config = XDocument.Load(ConfigFile)
         For Each Setting In Config.Descendants("setting")
-            If Settings.ContainsKey(Setting.@name) Then Setting.Element("value").Value = Settings(Setting.@name)
+            If Setting.@name = "Procedures_SiloService_SiloFunctions" Then Setting.Element("value").Value = SiloService
+            If Setting.@name = "APIServer" Then Setting.Element("value").Value = APIServer
         Next
         Config.Save(ConfigFile)
-        Return New Running("ActiveAPI.exe", Arguments, New Dictionary(Of String, String) From {{"MONO_TRACE_LISTENER", "Console.Out"}})
+        Return New Running("ActiveAPI.exe", Arguments, New Dictionary(Of String, String) From {{"MONO_TRACE_LISTENER", "Console.Out"}}, OnLine)
+    End Function
+
+    ''' <summary>
+    ''' Runs the program until the pass that calls the API row IDKey has ended. When that pass
+    ''' starts, a row with Done = 1 is put in batch 0; the next pass's Done check finds it and the
+    ''' chain holds, as one such row holds every batch.
+    ''' </summary>
+    Public Function RunUntilPassOf(Data As DataLayer, IDKey As Long, Arguments As String, Optional APIServer As String = "http://localhost:50732") As Running
+        Dim Checks As Integer = -1
+        Dim Hold = Sub(Line As String)
+                       If Checks >= 0 OrElse Not Line.Contains(vbTab & "Calling " & IDKey & vbTab) Then Return
+                       Data.Execute("INSERT INTO API (Batch, Done) VALUES (0, 1)")
+                       Checks = Data.DoneChecks()
+                   End Sub
+        Dim Program = StartProgram(Arguments, APIServer:=APIServer, OnLine:=Hold)
+        Dim Until = Now.AddSeconds(30)
+        Do Until Checks >= 0 AndAlso Data.DoneChecks() > Checks
+            If Now > Until Then Throw New TimeoutException(String.Join(vbLf, Program.Lines))
+            Thread.Sleep(20)
+        Loop
+        Return Program
+    End Function
+
+    ''' <summary>Starts the events API stand-in with the given clients and events as its data file.</summary>
+    Public Function StartEventsAPI(Clients As Object, Events As Object) As Running
+        Dim DataFile = Path.Combine(Path.GetTempPath(), "activeapi-events-" & Guid.NewGuid().ToString("N") & ".json")
+        File.WriteAllText(DataFile, Newtonsoft.Json.Linq.JObject.FromObject(New With {.clients = Clients, .events = Events}).ToString())
+        Dim Service As New Running("EventsAPI.exe", """" & DataFile & """")
+        If Service.WaitFor("stand-in on") Is Nothing Then Throw New InvalidOperationException(String.Join(vbLf, Service.Lines))
+        Return Service
     End Function
 
     ''' <summary>The names of the X windows on the display: the forms' titles and their controls' texts.</summary>
@@ -86,6 +123,18 @@ Public Class DataLayer
     Public Sub Reset()
         Execute("DELETE FROM API; DELETE FROM APIBuffer; DELETE FROM Assets; DELETE FROM ImportClientCodes")
     End Sub
+
+    ''' <summary>How many Done checks (CallRoutine's first query) the stand-in has been asked.</summary>
+    Public Function DoneChecks() As Integer
+        Return Service.Lines.Where(Function(L) L.EndsWith("From API Where Done = '1'")).Count()
+    End Function
+
+    ''' <summary>Puts an API row in place and returns its IDKey.</summary>
+    Public Function AddRow(Batch As Integer, ClientCode As String, APIKey As String, Optional Ready As Integer = 1, Optional Done As Integer = 0) As Long
+        Execute("INSERT INTO API (Batch, Ready, Done, Client, ClientCode, APIKey, SecretKey) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6)",
+                Batch, Ready, Done, "Client " & ClientCode, ClientCode, APIKey, "secret")
+        Return CLng(Rows("SELECT MAX(IDKey) AS IDKey FROM API")(0)("IDKey"))
+    End Function
 
     Public Sub Execute(SQL As String, ParamArray Values As Object())
         Using Connection = Open(), Command = Prepare(Connection, SQL, Values)

@@ -10,8 +10,7 @@ Public Class StartTests
     <InlineData("B=3;1", "ActiveTrack|API engine 3 (SCANS)")>
     <InlineData("B=x", "ActiveTrack|API engine 0 (ALARMS)")>
     Sub StartNamesTheEngineAndStartsTheFirstPass(Argument As String, Title As String)
-        Dim Settings As New Dictionary(Of String, String) From {{"Procedures_SiloService_SiloFunctions", "http://localhost:50739/SiloFunctions.asmx"}}
-        Using Program = StartProgram(Argument, Settings)
+        Using Program = StartProgram(Argument, SiloService:="http://localhost:50739/SiloFunctions.asmx")
             Assert.NotNull(Program.WaitFor("Error 8091: "))
             Dim Windows = WindowNames()
             Assert.Contains("""" & Title & """: ()  761x320", Windows)

@@ -71,6 +71,15 @@ Namespace My
                 Return CType(Me("Backlog"), Integer)
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("https://api.app2.active-view.eu")>
+        Public ReadOnly Property APIServer() As String
+            Get
+                Return CType(Me("APIServer"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
