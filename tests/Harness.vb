@@ -94,14 +94,22 @@ Module Harness
         Return Service
     End Function
 
-    ''' <summary>The names of the X windows on the display: the forms' titles and their controls' texts.</summary>
-    Public Function WindowNames() As String
+    ''' <summary>
+    ''' The names of the X windows on the display: the forms' titles and their controls' texts, read
+    ''' again for up to 10 seconds until they hold all of Expected, since a window is named after Load.
+    ''' </summary>
+    Public Function WindowNames(ParamArray Expected() As String) As String
         Dim Info As New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using Lister = Process.Start(Info)
-            Dim Text = Lister.StandardOutput.ReadToEnd()
-            Lister.WaitForExit()
-            Return Text
-        End Using
+        Dim Text = ""
+        For Attempt = 1 To 50
+            Using Lister = Process.Start(Info)
+                Text = Lister.StandardOutput.ReadToEnd()
+                Lister.WaitForExit()
+            End Using
+            If Expected.All(Function(Name) Text.Contains(Name)) Then Exit For
+            Thread.Sleep(200)
+        Next
+        Return Text
     End Function
 End Module
 

@@ -12,9 +12,10 @@ Public Class StartTests
     Sub StartNamesTheEngineAndStartsTheFirstPass(Argument As String, Title As String)
         Using Program = StartProgram(Argument, SiloService:="http://localhost:50739/SiloFunctions.asmx")
             Assert.NotNull(Program.WaitFor("Error 8091: "))
-            Dim Windows = WindowNames()
-            Assert.Contains("""" & Title & """: ()  761x320", Windows)
-            Assert.Contains("""" & Title & """: ()  456x13", Windows)
+            Dim Form = """" & Title & """: ()  761x320", Label = """" & Title & """: ()  456x13"
+            Dim Windows = WindowNames(Form, Label)
+            Assert.Contains(Form, Windows)
+            Assert.Contains(Label, Windows)
         End Using
     End Sub
 End Class
