@@ -9,7 +9,7 @@ Module FunctionBAS
     Public IDPerson As Double = 2
 
     Public conSQL As New ADODB.Connection
-    Public ConnectionString As String = "Provider=SQLOLEDB.1;Password=<database-password>;Persist Security Info=True;User ID=sa;Initial Catalog=ActiveCloud;Data Source=203.0.113.10\NEXUS"
+    Public ConnectionString As String = My.Settings.ConnectionString
 
 #Region "Server"
 
@@ -78,7 +78,7 @@ Module FunctionBAS
         DES.Key = hashMD5.ComputeHash(ASCIIEncoding.ASCII.GetBytes(sKey))
         DES.Mode = CipherMode.ECB
         Dim DESEncrypter As ICryptoTransform = DES.CreateEncryptor
-        Dim Buffer As Byte() = System.Text.ASCIIEncoding.ASCII.GetBytes(sIn)
+        Dim Buffer As Byte() = System.Text.Encoding.UTF8.GetBytes(sIn)
         EncryptTripleDES = Convert.ToBase64String(DESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
     End Function
 
@@ -89,7 +89,7 @@ Module FunctionBAS
         DES.Mode = CipherMode.ECB
         Dim DESEncrypter As ICryptoTransform = DES.CreateDecryptor
         Dim Buffer As Byte() = Convert.FromBase64String(sOut)
-        DecryptTripleDES = ASCIIEncoding.ASCII.GetString(DESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
+        DecryptTripleDES = Encoding.UTF8.GetString(DESEncrypter.TransformFinalBlock(Buffer, 0, Buffer.Length))
     End Function
 
 #End Region
@@ -115,6 +115,7 @@ Module FunctionBAS
             End If
         Catch ex As Exception
             Debug.Print("Error 5532433: " & ex.Message, TheKeep)
+            ExecuteCommand = "Error 5532433: " & ex.Message
         End Try
     End Function
 #End Region

@@ -54,8 +54,10 @@ Public Class fNode
             Me.Text = "ActiveTrack|API engine " & Batch & " (" & Tagging & ")"
             Me.lTitle.Text = "ActiveTrack|API engine " & Batch & " (" & Tagging & ")"
             ' The window starts minimised. The first pass runs from Load, and later passes are
-            ' chained by the fetches.
+            ' chained by the fetches, or run on tCycle's tick half a second after a pass that
+            ' starts no fetch.
             Me.WindowState = FormWindowState.Minimized
+            tCycle.Interval = 500
             CallRoutine()
         Catch ex As Exception
 
@@ -63,8 +65,8 @@ Public Class fNode
     End Sub
 
     ''' <summary>
-    ''' The timer is disabled first, so one tick gives exactly one pass. APICallV1Async arms it
-    ''' again.
+    ''' The timer is disabled first, so one tick gives exactly one pass. APICallV1Async, and a
+    ''' pass of CallRoutine that starts no fetch, arm it again.
     ''' </summary>
     Private Sub tCycle_Tick(sender As Object, e As EventArgs) Handles tCycle.Tick
         tCycle.Enabled = False
@@ -79,59 +81,73 @@ Public Class fNode
     ''' Each pass claims one API row of this batch, lowest IDKey first, and starts its fetch. The
     ''' fetch calls CallRoutine again when it finishes, so the work runs as a chain of passes rather
     ''' than on a timer. When no row is Ready, the whole batch is re-armed and the chain goes on.
+    ''' A pass that starts no fetch (a Done row, an empty batch or an error, which is logged)
+    ''' arms tCycle instead, and the next pass runs on its tick.
     ''' </summary>
     Private Sub CallRoutine()
-        If ConnectServer() Then
-            ' As in every lookup here, the arguments are table, column to match, column to return
-            ' and value to match. So this returns the IDKey of an API row whose Done is 1, or zero
-            ' when there is none. The lookup ignores Batch, and nothing in this class sets Done to
-            ' 1, so one such row anywhere in API holds back this pass for every batch.
-            Dim Done As Double = RetrieveValue("API", "Done", "IDKey", 1)
-            If Done = 0 Then
-                Dim APISQL As String = "Select TOP 1 * FROM API WHERE Batch = " & Batch & " AND Ready = 1 ORDER BY IDKey"
-                Dim APIRST As Recordset = RecordsetCreator(APISQL)
-                If Not APIRST.EOF Then
-                    Dim IDKey As Double = APIRST.Fields("IDKey").Value
-                    Dim ClientCode As String = APIRST.Fields("Client").Value
-                    ' These names cross over. ClientID takes the ClientCode column and ClientCode
-                    ' takes the Client column. EventData receives ClientID first, so its
-                    ' ClientCode parameter holds the ClientCode column. Its clientId query string
-                    ' and its WHERE ClientCode updates both rely on that.
-                    Dim ClientID As String = APIRST.Fields("ClientCode").Value
-                    Dim LastAPICall As DateTime = APIRST.Fields("LastAPICall").Value
-                    Dim APIKey As String = APIRST.Fields("APIKey").Value
-                    Dim SecretKey As String = APIRST.Fields("SecretKey").Value
-                    ' Clearing Ready before the fetch is what moves the next pass on to the
-                    ' following row. If this update does not happen, the same row is selected
-                    ' again.
-                    ExecuteCommand("Update API SET Ready = 0 WHERE IDKey = " & IDKey)
-                    Dim Backlog As Integer = -1
-                    ' The first round after start-up uses 12 hours instead of 1. EventData sizes
-                    ' its own window from My.Settings.Backlog, so this value shapes only
-                    ' APICallV1Async windows.
-                    If Startup Then Backlog = -12
-                    Dim StartedRoutine = Now
-                    ' EventData is started without Await. It runs only up to its first Await and
-                    ' then returns, so APIRST.Close below runs while the request is still
-                    ' outstanding. The rest of EventData, including its closing CallRoutine,
-                    ' resumes later on the UI thread through the Windows Forms synchronization
-                    ' context. Each pass's stack therefore unwinds at the Await instead of
-                    ' growing.
-                    Dim MyLoad = EventData(ClientID, ClientCode, LastAPICall, APIKey, SecretKey, IDKey, Backlog)
+        Try
+            If ConnectServer() Then
+                ' As in every lookup here, the arguments are table, column to match, column to
+                ' return and value to match. So this returns the IDKey of an API row whose Done is
+                ' 1, or zero when there is none. The lookup ignores Batch, and nothing in this class
+                ' sets Done to 1, so one such row anywhere in API holds back the passes of every
+                ' batch until it is cleared.
+                Dim Done As Double = RetrieveValue("API", "Done", "IDKey", 1)
+                If Done = 0 Then
+                    Dim APISQL As String = "Select TOP 1 * FROM API WHERE Batch = " & Batch & " AND Ready = 1 ORDER BY IDKey"
+                    Dim APIRST As Recordset = RecordsetCreator(APISQL)
+                    If Not APIRST.EOF Then
+                        Dim IDKey As Double = APIRST.Fields("IDKey").Value
+                        Dim ClientCode As String = APIRST.Fields("Client").Value
+                        ' These names cross over. ClientID takes the ClientCode column and ClientCode
+                        ' takes the Client column. EventData receives ClientID first, so its
+                        ' ClientCode parameter holds the ClientCode column. Its clientId query string
+                        ' and its WHERE ClientCode updates both rely on that.
+                        Dim ClientID As String = APIRST.Fields("ClientCode").Value
+                        Dim LastAPICall As DateTime = APIRST.Fields("LastAPICall").Value
+                        Dim APIKey As String = APIRST.Fields("APIKey").Value
+                        Dim SecretKey As String = APIRST.Fields("SecretKey").Value
+                        ' Clearing Ready before the fetch is what moves the next pass on to the
+                        ' following row. If this update does not happen, the same row is selected
+                        ' again.
+                        ExecuteCommand("Update API SET Ready = 0 WHERE IDKey = " & IDKey)
+                        Dim Backlog As Integer = -1
+                        ' The first round after start-up uses 12 hours instead of 1. EventData sizes
+                        ' its own window from My.Settings.Backlog, so this value shapes only
+                        ' APICallV1Async windows.
+                        If Startup Then Backlog = -12
+                        Dim StartedRoutine = Now
+                        ' EventData is started without Await. It runs only up to its first Await and
+                        ' then returns, so APIRST.Close below runs while the request is still
+                        ' outstanding. The rest of EventData, including its closing CallRoutine,
+                        ' resumes later on the UI thread through the Windows Forms synchronization
+                        ' context. Each pass's stack therefore unwinds at the Await instead of
+                        ' growing.
+                        Dim MyLoad = EventData(ClientID, ClientCode, LastAPICall, APIKey, SecretKey, IDKey, Backlog)
+                    Else
+                        ' This re-arms every row of the batch at once. The recursive CallRoutine
+                        ' runs while Startup is still True, so the first row after the reset also
+                        ' gets the 12 hour backlog. Startup turns False only after that call
+                        ' returns. A batch without rows has nothing to claim, so it waits for
+                        ' tCycle's tick instead of calling itself again.
+                        ExecuteCommand("Update API SET Ready = 1, Done = 0 WHERE Batch = " & Batch)
+                        Feedback("************************************************")
+                        Feedback("BATCH RESET")
+                        Feedback("************************************************")
+                        If RetrieveValue("API", "Batch", "IDKey", Batch) = "0" Then tCycle.Enabled = True Else CallRoutine()
+                        Startup = False
+                    End If
+                    APIRST.Close()
                 Else
-                    ' This re-arms every row of the batch at once. The recursive CallRoutine runs
-                    ' while Startup is still True, so the first row after the reset also gets the
-                    ' 12 hour backlog. Startup turns False only after that call returns.
-                    ExecuteCommand("Update API SET Ready = 1, Done = 0 WHERE Batch = " & Batch)
-                    Feedback("************************************************")
-                    Feedback("BATCH RESET")
-                    Feedback("************************************************")
-                    CallRoutine()
-                    Startup = False
+                    tCycle.Enabled = True
                 End If
-                APIRST.Close()
+            Else
+                tCycle.Enabled = True
             End If
-        End If
+        Catch ex As Exception
+            Feedback(ex.Message)
+            tCycle.Enabled = True
+        End Try
     End Sub
 
     ''' <summary>
@@ -398,6 +414,7 @@ Public Class fNode
             request.AddHeader("X-API-KEY", APIKey)
             request.AddHeader("X-API-SECRET", SecretKey)
             Dim response = Await restClient.ExecuteAsync(request)
+            restClient.Dispose()
             Dim Content = response.Content
             Dim Running As Boolean = True
             Dim Reason As String = "DATA RETRIEVED"
@@ -560,6 +577,7 @@ Public Class fNode
             request.AddHeader("X-API-KEY", APIKey)
             request.AddHeader("X-API-SECRET", SecretKey)
             Dim response = Await client.ExecuteAsync(request)
+            client.Dispose()
             Dim Content = response.Content
             Dim Running As Boolean = True
             Dim Reason As String = "DATA RETRIEVED"
@@ -638,6 +656,7 @@ Public Class fNode
             request.AddHeader("X-API-KEY", APIKey)
             request.AddHeader("X-API-SECRET", SecretKey)
             Dim response = Await client.ExecuteAsync(request)
+            client.Dispose()
             Dim Content = response.Content
             Dim Running As Boolean = True
             Dim Reason As String = "DATA RETRIEVED"
@@ -789,6 +808,7 @@ Public Class fNode
             Request1.AddHeader("X-API-KEY", APIKey)
             Request1.AddHeader("X-API-SECRET", SecretKey)
             Dim Response1 = Await client.ExecuteAsync(Request1)
+            client.Dispose()
             Dim Content As String = Response1.Content
             Dim Running As Boolean = True
             Dim Reason As String = "DATA RETRIEVED"
@@ -1023,6 +1043,7 @@ Public Class fNode
             request.AddHeader("X-API-KEY", APIKey)
             request.AddHeader("X-API-SECRET", SecretKey)
             Dim response = Await client.ExecuteAsync(request)
+            client.Dispose()
             Dim Content = response.Content
             Dim Running As Boolean = True
             Dim Reason As String = "DATA RETRIEVED"
@@ -1124,6 +1145,7 @@ Public Class fNode
             Request1.AddHeader("X-API-KEY", APIKey)
             Request1.AddHeader("X-API-SECRET", SecretKey)
             Dim Response1 = Await client.ExecuteAsync(Request1)
+            client.Dispose()
             Dim Content As String = Response1.Content
             Dim Running As Boolean = True
             Dim Reason As String = "DATA RETRIEVED"
@@ -1327,7 +1349,7 @@ Public Class fNode
 
                             End Try
                             If IDSite = 0 AndAlso SiteName <> "" Then
-                                IDSite = RetrieveValue("Sites", "Site", "[Site id]", SiteID)
+                                IDSite = RetrieveValue("Sites", "[Site id]", "IDSite", SiteID)
                             End If
                             If IDSite = 0 AndAlso SiteName <> "" Then
                                 ' This matches by site name, so two sites with the same name
@@ -1342,7 +1364,7 @@ Public Class fNode
                                 IDClient = RetrieveValue("Clients", "ID", "IDClient", ClientID)
                                 If IDClient > 0 Then
                                     ExecuteCommand("Insert Into Sites (IDClient, Site, [Site id]) Values (" & IDClient & ", '" & CleanString(SiteName, False, False, False) & "', '" & CleanString(SiteID, False, False, False) & "')")
-                                    IDSite = RetrieveValue("Sites", "Site", "[Site id]", SiteID)
+                                    IDSite = RetrieveValue("Sites", "[Site id]", "IDSite", SiteID)
                                 End If
                             End If
                             ' An asset is created only when the event has a known site and carries
@@ -1410,7 +1432,7 @@ Public Class fNode
                                 ' named by its rfid when no name came with it. Scans are written
                                 ' only when DoTags is 1, so in alarm mode tags are registered but
                                 ' no scan is stored.
-                                If EventType = "READ" Or EventType = "TAG COMPLETED" Then
+                                If EventType = "READ" Or EventType = "TAG_COMPLETED" Then
                                     If IDTag = 0 Then
                                         If EventTagName = "" Then EventTagName = EventTag
                                         ExecuteCommand("Insert Into SiteTags (IDSite, ID, TagName) Values (" & IDSite & ", '" & SqlText(EventTag) & "', '" & CleanString(EventTagName, False, False, False) & "')")
@@ -1547,6 +1569,7 @@ Public Class fNode
             Request1.AddHeader("X-API-KEY", APIKey)
             Request1.AddHeader("X-API-SECRET", SecretKey)
             Dim Response1 = Await client.ExecuteAsync(Request1)
+            client.Dispose()
             Dim Content As String = Response1.Content
             Dim Running As Boolean = True
             Dim Reason As String = "DATA RETRIEVED"
@@ -1748,7 +1771,7 @@ Public Class fNode
                             Try
                                 IDCell = RowCount("deviceData")("phoneNumber")
                                 If IDCell <> "" Then
-                                    ExecuteCommand("Update Assets SET Cell = '" & CleanString(IDCell, False, False, False) & "' WHERE Serial = '" & CleanString(DeviceSerial, False, False, False) & "' OR [Device id] = " & SqlNumber(DeviceID))
+                                    ExecuteCommand("Update Assets SET Cell = '" & CleanString(IDCell, False, False, False) & "' WHERE Serial = NULLIF('" & CleanString(DeviceSerial, False, False, False) & "', '') OR [Device id] = " & If(DeviceID = "", "NULL", SqlNumber(DeviceID)))
                                 End If
                             Catch ex As Exception
 

@@ -25,6 +25,9 @@ Public Class DataLayerTests
     Sub ExecuteCommandAnswersOKElseTheDatabaseError()
         Assert.Equal("OK", ExecuteCommand("Insert Into ImportClientCodes (client_id, client_name) Values ('c-1', 'Client One')"))
         Assert.Equal("Client One", Data.Rows("SELECT client_name FROM ImportClientCodes")(0)("client_name"))
+        Assert.Equal("OK", ExecuteCommand("Insert Into ImportClientCodes (client_id, client_name) Values ('c-2', 'Société Générale')"))
+        Assert.Equal("Société Générale", Data.Rows("SELECT client_name FROM ImportClientCodes WHERE client_id = @p0", "c-2")(0)("client_name"))
+        Assert.Equal("Société Générale", RetrieveValue("ImportClientCodes", "client_id", "client_name", "c-2"))
         Assert.StartsWith("Error 5532433: ", ExecuteCommand("Insert Into NoSuchTable (x) Values (1)"))
     End Sub
 End Class

@@ -103,6 +103,53 @@ Public Class EventFetchTests
         End Using
     End Sub
 
+    ''' <summary>An empty batch lets Load end, so the window is shown, and the engine waits for a row.</summary>
+    <Fact>
+    Sub AnEmptyBatchWaitsForItsFirstRow()
+        Using EventsAPI = StartEventsAPI(Client, {}), Program = StartProgram("B=5;0")
+            Assert.NotNull(Program.WaitFor(vbTab & "BATCH RESET"))
+            Assert.Contains("Map State: IsViewable", WindowInfo("-name ""ActiveTrack|API engine 5 (ALARMS)""", "Map State: IsViewable"))
+            Dim Key = Data.AddRow(5, "c-1", "k-1")
+            Assert.NotNull(Program.WaitFor(vbTab & "Calling " & Key & vbTab))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub APassHeldByADoneRowGoesOnOnceItIsCleared()
+        Dim Key = Data.AddRow(1, "c-1", "k-1")
+        Using EventsAPI = StartEventsAPI(Client, {}), Program = RunUntilPassOf(Data, Key, "B=1;0")
+            Data.Execute("UPDATE API SET Done = 0 WHERE Batch = 0")
+            Assert.NotNull(Program.WaitFor(vbTab & "BATCH RESET"))
+        End Using
+    End Sub
+
+    ''' <summary>The row after a fetch cannot be read: its error is logged and it is read again on the next tick.</summary>
+    <Fact>
+    Sub ARowThatCannotBeReadIsLoggedAndTriedAgain()
+        Dim Key = Data.AddRow(1, "c-1", "k-1")
+        Dim Unread = Data.AddRow(1, "c-1", "k-1")
+        Data.Execute("UPDATE API SET SecretKey = NULL WHERE IDKey = @p0", Unread)
+        Using EventsAPI = StartEventsAPI(Client, {}), Program = StartProgram("B=1;0")
+            Assert.NotNull(Program.WaitFor(vbTab & "Calling " & Key & vbTab))
+            Assert.NotNull(Program.WaitFor("DBNull"))
+            Data.Execute("UPDATE API SET SecretKey = 'secret' WHERE IDKey = @p0", Unread)
+            Assert.NotNull(Program.WaitFor(vbTab & "Calling " & Unread & vbTab))
+        End Using
+    End Sub
+
+    ''' <summary>An event without a serial gives its phone number to its device's asset alone.</summary>
+    <Fact>
+    Sub APhoneNumberGoesToItsOwnAssetOnly()
+        Data.Execute("INSERT INTO Assets (IDSite, Asset, [Device id], Serial) VALUES (@p0, @p1, @p2, @p3)", 1, "Phone 1", 5001, "")
+        Data.Execute("INSERT INTO Assets (IDSite, Asset, [Device id], Serial) VALUES (@p0, @p1, @p2, @p3)", 1, "Phone 2", 5002, "SN-2")
+        Dim Key = Data.AddRow(1, "c-1", "k-1")
+        Dim NoSerial = New With {.eventId = "e-1", .clientId = "c-1", .creationTime = ApiTime(-5), .receivedByAlarmEventServiceTime = ApiTime(-4),
+            .deviceEventType = "ALARM", .site = New With {.id = 101, .name = "Gate"}, .deviceData = New With {.id = 5002, .name = "Phone 2", .sn = "", .phoneNumber = "+27820000002"}}
+        Using EventsAPI = StartEventsAPI(Client, {NoSerial}), Program = RunUntilPassOf(Data, Key, "B=1;0")
+            Assert.Equal(New Object() {DBNull.Value, "+27820000002"}, Data.Rows("SELECT Cell FROM Assets ORDER BY IDAsset").Select(Function(R) R("Cell")))
+        End Using
+    End Sub
+
     <Fact>
     Sub AnEventThatCannotBeStoredIsLoggedAndSkipped()
         Dim Key = Data.AddRow(1, "c-1", "k-1")

@@ -99,11 +99,16 @@ Module Harness
     ''' again for up to 10 seconds until they hold all of Expected, since a window is named after Load.
     ''' </summary>
     Public Function WindowNames(ParamArray Expected() As String) As String
-        Dim Info As New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Return WindowInfo("-root -tree", Expected)
+    End Function
+
+    ''' <summary>What xwininfo prints with the given arguments, read again in the same way until it holds all of Expected.</summary>
+    Public Function WindowInfo(Arguments As String, ParamArray Expected() As String) As String
+        Dim Info As New ProcessStartInfo("xwininfo", Arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         Dim Text = ""
         For Attempt = 1 To 50
             Using Lister = Process.Start(Info)
-                Text = Lister.StandardOutput.ReadToEnd()
+                Text = Lister.StandardOutput.ReadToEnd() & Lister.StandardError.ReadToEnd()
                 Lister.WaitForExit()
             End Using
             If Expected.All(Function(Name) Text.Contains(Name)) Then Exit For

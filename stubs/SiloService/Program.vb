@@ -163,7 +163,7 @@ Module Program
 
     Private Function EncryptTripleDES(Plain As String) As String
         Using DES = TripleDESFor(Key), Encryptor = DES.CreateEncryptor()
-            Dim Buffer = Encoding.ASCII.GetBytes(Plain)
+            Dim Buffer = Encoding.UTF8.GetBytes(Plain)
             Return Convert.ToBase64String(Encryptor.TransformFinalBlock(Buffer, 0, Buffer.Length))
         End Using
     End Function
@@ -171,7 +171,7 @@ Module Program
     Private Function DecryptTripleDES(Cipher As String) As String
         Using DES = TripleDESFor(Key), Decryptor = DES.CreateDecryptor()
             Dim Buffer = Convert.FromBase64String(Cipher)
-            Return Encoding.ASCII.GetString(Decryptor.TransformFinalBlock(Buffer, 0, Buffer.Length))
+            Return Encoding.UTF8.GetString(Decryptor.TransformFinalBlock(Buffer, 0, Buffer.Length))
         End Using
     End Function
 

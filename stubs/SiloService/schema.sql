@@ -8,7 +8,7 @@ CREATE TABLE API (
     Client VARCHAR(100) NOT NULL DEFAULT '',
     ClientCode VARCHAR(100) NOT NULL DEFAULT '',
     APIKey VARCHAR(200) NOT NULL DEFAULT '',
-    SecretKey VARCHAR(200) NOT NULL DEFAULT '',
+    SecretKey VARCHAR(200) DEFAULT '',
     LastAPICall DATETIME NOT NULL DEFAULT (datetime('now', 'localtime')),
     LastAPIData DATETIME,
     LastResponse VARCHAR(640),
