@@ -9,34 +9,6 @@ Namespace ResponderService
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
         '''<remarks/>
-        Public Overloads Sub CalculateETAAsync(ByVal IDStructure As Double, ByVal IDHost As Double, ByVal userState As Object)
-            ' The callback delegate is created on the first async call and reused for every later
-            ' call. All pending ceoSubmit, idem and other calls of one kind share it and are told
-            ' apart only by userState.
-            If (Me.CalculateETAOperationCompleted Is Nothing) Then
-                Me.CalculateETAOperationCompleted = AddressOf Me.OnCalculateETAOperationCompleted
-            End If
-            ' The method name string must match a method of this class that carries the SOAP
-            ' attribute. The base class reads the action, namespaces and parameter encoding from
-            ' that method. The array must list the values in that method's parameter order,
-            ' because they are serialized by position.
-            Me.InvokeAsync("CalculateETA", New Object() {IDStructure, IDHost}, Me.CalculateETAOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnCalculateETAOperationCompleted(ByVal arg As Object)
-            ' This tests the hidden backing field of the event. With no handler attached, the
-            ' reply, including any error or cancellation, is dropped and nothing reports it.
-            If (Not (Me.CalculateETACompletedEvent) Is Nothing) Then
-                ' The base class always hands this callback an InvokeCompletedEventArgs, so the
-                ' cast holds for every call started through InvokeAsync.
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                ' On failure or cancellation, invokeArgs.Results may be Nothing. It is passed on
-                ' as is, and the Result property throws before it indexes into it.
-                RaiseEvent CalculateETACompleted(Me, New CalculateETACompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        '''<remarks/>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/ceoSubmit", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function ceoSubmit(ByVal ID As String, ByVal DeviceID As String) As String
             ' Blocks the calling thread until the reply arrives or Timeout elapses. A SOAP fault

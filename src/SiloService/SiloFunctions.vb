@@ -243,6 +243,177 @@ Namespace SiloService
         '''<remarks/>
         Public Event ActiveViewPersonGetCompleted As ActiveViewPersonGetCompletedEventHandler
         
+        '''<remarks/>
+        Public Event ActiveViewAlertsCompleted As ActiveViewAlertsCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event ActiveViewReportSitesCompleted As ActiveViewReportSitesCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event ActiveViewAlertCompleted As ActiveViewAlertCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event ActiveViewSupporSitesCompleted As ActiveViewSupporSitesCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event ActiveViewSupporAssetsCompleted As ActiveViewSupporAssetsCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event ActiveViewSupportFaultTypesCompleted As ActiveViewSupportFaultTypesCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event ActiveViewSupportRegisterCompleted As ActiveViewSupportRegisterCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event NotificationsCompleted As NotificationsCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event NotificationsClearCompleted As NotificationsClearCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event FetchStageCompleted As FetchStageCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event TeltonikaCompleted As TeltonikaCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event CheckLicenseCompleted As CheckLicenseCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event ViewReportCompleted As ViewReportCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event xTestDatabaseCompleted As xTestDatabaseCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event FetchRecordsCompleted As FetchRecordsCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event FetchJSONCompleted As FetchJSONCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event ExecuteCommandCompleted As ExecuteCommandCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event OpenFileCompleted As OpenFileCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event ManageDocumentVersionCompleted As ManageDocumentVersionCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event ExecuteAlgorithmCompleted As ExecuteAlgorithmCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event UpdateFileCompleted As UpdateFileCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event SavePhotoCompleted As SavePhotoCompletedEventHandler
+        
+        '''<remarks/>
+        Public Event SaveLogCompleted As SaveLogCompletedEventHandler
+        
+        ''' <summary>
+        ''' Each event reports the end of one asynchronous remote call. Subscribe before starting
+        ''' the call to be told when it finishes. In Visual Basic, raising an event with no handlers
+        ''' attached does nothing, so subscribing is optional.
+        ''' </summary>
+        Public Event SaveFileCompleted As SaveFileCompletedEventHandler
+        
+        Public Event ManageFileCompleted As ManageFileCompletedEventHandler
+        
+        Public Event DeployReportCompleted As DeployReportCompletedEventHandler
+        
+        ''' <summary>
+        ''' Event names, lower-case ones included, are public members, so renaming one breaks any
+        ''' caller attached through Handles or AddHandler.
+        ''' </summary>
+        Public Event mobileFetchRecordsCompleted As mobileFetchRecordsCompletedEventHandler
+        
+        Public Event mobileFetchAssetCompleted As mobileFetchAssetCompletedEventHandler
+        
+        Public Event pythonFetchAssetCompleted As pythonFetchAssetCompletedEventHandler
+        
+        Public Event mobileFetchUsersCompleted As mobileFetchUsersCompletedEventHandler
+        
+        Public Event HostPositionCompleted As HostPositionCompletedEventHandler
+        
+        Public Event mobileFetchListCompleted As mobileFetchListCompletedEventHandler
+        
+        Public Event IdentifyHostCompleted As IdentifyHostCompletedEventHandler
+        
+        Public Event DropFileCompleted As DropFileCompletedEventHandler
+        
+        Public Event DropAssetFileCompleted As DropAssetFileCompletedEventHandler
+        
+        Public Event mobileExecuteCommandCompleted As mobileExecuteCommandCompletedEventHandler
+        
+        Public Event SaveImageCompleted As SaveImageCompletedEventHandler
+        
+        Public Event DownloadImageCompleted As DownloadImageCompletedEventHandler
+        
+        Public Event CheckMessagesCompleted As CheckMessagesCompletedEventHandler
+        
+        Public Event AppStateCompleted As AppStateCompletedEventHandler
+        
+        Public Event CheckAlarmsCompleted As CheckAlarmsCompletedEventHandler
+        
+        Public Event CheckActiveAlarmsCompleted As CheckActiveAlarmsCompletedEventHandler
+        
+        ''' <summary>
+        ''' Each event has its own delegate type, so a handler must match that delegate's signature.
+        ''' </summary>
+        Public Event RomeoCoordsCompleted As RomeoCoordsCompletedEventHandler
+        
+        Public Event RomeoStatusCompleted As RomeoStatusCompletedEventHandler
+        
+        Public Event AckNoticeCompleted As AckNoticeCompletedEventHandler
+        
+        Public Event AckAlarmCompleted As AckAlarmCompletedEventHandler
+        
+        Public Event FetchAlarmsCompleted As FetchAlarmsCompletedEventHandler
+        
+        Public Event FetchActiveAlarmsCompleted As FetchActiveAlarmsCompletedEventHandler
+        
+        Public Event FetchMessagesCompleted As FetchMessagesCompletedEventHandler
+        
+        Public Event CurrentInfoCompleted As CurrentInfoCompletedEventHandler
+        
+        Public Event CurrentLongitudeCompleted As CurrentLongitudeCompletedEventHandler
+        
+        Public Event CurrentLatitudeCompleted As CurrentLatitudeCompletedEventHandler
+        
+        Public Event SetCommandCompleted As SetCommandCompletedEventHandler
+        
+        Public Event UtilisedCompleted As UtilisedCompletedEventHandler
+        
+        Public Event CalculateRouteCompleted As CalculateRouteCompletedEventHandler
+        
+        Public Event AssetStateCompleted As AssetStateCompletedEventHandler
+        
+        Public Event ClosestSiteCompleted As ClosestSiteCompletedEventHandler
+        
+        Public Event ClosestSiteExCompleted As ClosestSiteExCompletedEventHandler
+        
+        Public Event PanicCompleted As PanicCompletedEventHandler
+        
+        Public Event DiligenceCompleted As DiligenceCompletedEventHandler
+        
+        Public Event CalculateETACompleted As CalculateETACompletedEventHandler
+        
+        Public Event ceoSubmitCompleted As ceoSubmitCompletedEventHandler
+        
+        Public Event idemCompleted As idemCompletedEventHandler
+        
+        Public Event ManageScannerCompleted As ManageScannerCompletedEventHandler
+        
+        Public Event SaveVideoCompleted As SaveVideoCompletedEventHandler
+        
+        Public Event SaveDocumentCompleted As SaveDocumentCompletedEventHandler
+        
+        Public Event ManageScanCompleted As ManageScanCompletedEventHandler
+        
+        Public Event GetSettingCompleted As GetSettingCompletedEventHandler
+        
     End Class
     
 End Namespace

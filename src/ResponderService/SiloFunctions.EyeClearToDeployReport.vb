@@ -1,55 +1,245 @@
 Option Strict Off
 Option Explicit On
 
+Imports System
+Imports System.ComponentModel
+Imports System.Web.Services
+Imports System.Web.Services.Protocols
+Imports System.Xml.Serialization
 
-Namespace SiloService
+Namespace ResponderService
     
     Partial Public Class SiloFunctions
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
+        ''' <summary>
+        ''' The action URI and both namespaces must match the service description exactly. With
+        ''' Literal use and Wrapped style, the request body is one element named EyeClear whose
+        ''' children are named after the parameters, so renaming a parameter changes what the server
+        ''' receives.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/EyeClear", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function EyeClear(ByVal IDAlarm As String) As String
+            ' Invoke looks up the SOAP metadata by this method name, so the string must equal the
+            ' function's own name. The array must list arguments in declaration order. For
+            ' EyeClear("42") the body carries a single IDAlarm element with the text 42.
+            Dim results() As Object = Me.Invoke("EyeClear", New Object() {IDAlarm})
+            ' Element 0 of the results is always the service's return value. Any ByRef values come
+            ' after it.
+            Return CType(results(0),String)
+        End Function
+        
+        ''' <summary>
+        ''' Passing Nothing as userState lets several of these calls be outstanding at once. A
+        ''' non-null state object must be distinct for each call that is still pending.
+        ''' </summary>
+        Public Overloads Sub EyeClearAsync(ByVal IDAlarm As String)
+            Me.EyeClearAsync(IDAlarm, Nothing)
+        End Sub
+        
+        ''' <summary>
+        ''' Completion is raised through the synchronization context captured when this method is
+        ''' called. A call started on the Windows Forms UI thread therefore delivers
+        ''' EyeClearCompleted on that same thread.
+        ''' </summary>
+        Public Overloads Sub EyeClearAsync(ByVal IDAlarm As String, ByVal userState As Object)
+            ' The callback delegate is created on first use and then reused for every later call
+            ' on this instance.
+            If (Me.EyeClearOperationCompleted Is Nothing) Then
+                Me.EyeClearOperationCompleted = AddressOf Me.OnEyeClearOperationCompleted
+            End If
+            ' This returns once the request is queued. Network and server errors surface only
+            ' through the completed event's Error, not as an exception from this line.
+            Me.InvokeAsync("EyeClear", New Object() {IDAlarm}, Me.EyeClearOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnEyeClearOperationCompleted(ByVal arg As Object)
+            If (Not (Me.EyeClearCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent EyeClearCompleted(Me, New EyeClearCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' EyeAlarms and EyeAlarmsEx take the same Serial argument but are separate operations.
+        ''' Each has its own action URI and wrapper element.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/EyeAlarms", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function EyeAlarms(ByVal Serial As String) As String
+            Dim results() As Object = Me.Invoke("EyeAlarms", New Object() {Serial})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub EyeAlarmsAsync(ByVal Serial As String)
+            Me.EyeAlarmsAsync(Serial, Nothing)
+        End Sub
+        
+        Public Overloads Sub EyeAlarmsAsync(ByVal Serial As String, ByVal userState As Object)
+            If (Me.EyeAlarmsOperationCompleted Is Nothing) Then
+                Me.EyeAlarmsOperationCompleted = AddressOf Me.OnEyeAlarmsOperationCompleted
+            End If
+            Me.InvokeAsync("EyeAlarms", New Object() {Serial}, Me.EyeAlarmsOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnEyeAlarmsOperationCompleted(ByVal arg As Object)
+            If (Not (Me.EyeAlarmsCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent EyeAlarmsCompleted(Me, New EyeAlarmsCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' The Ex operation is sent under its own name. Sharing the EyeAlarms action here would
+        ''' route the call to the other operation.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/EyeAlarmsEx", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function EyeAlarmsEx(ByVal Serial As String) As String
+            Dim results() As Object = Me.Invoke("EyeAlarmsEx", New Object() {Serial})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub EyeAlarmsExAsync(ByVal Serial As String)
+            Me.EyeAlarmsExAsync(Serial, Nothing)
+        End Sub
+        
+        Public Overloads Sub EyeAlarmsExAsync(ByVal Serial As String, ByVal userState As Object)
+            If (Me.EyeAlarmsExOperationCompleted Is Nothing) Then
+                Me.EyeAlarmsExOperationCompleted = AddressOf Me.OnEyeAlarmsExOperationCompleted
+            End If
+            Me.InvokeAsync("EyeAlarmsEx", New Object() {Serial}, Me.EyeAlarmsExOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnEyeAlarmsExOperationCompleted(ByVal arg As Object)
+            If (Not (Me.EyeAlarmsExCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent EyeAlarmsExCompleted(Me, New EyeAlarmsExCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' AlarmDate travels as plain text, so the date format is whatever the server parses. This
+        ''' side applies no conversion.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/EyeAlarmStatus", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function EyeAlarmStatus(ByVal Ocylus As String, ByVal Asset As String, ByVal Alarm As String, ByVal AlarmDate As String) As String
+            ' Argument order must track the declared order Ocylus, Asset, Alarm, AlarmDate. All
+            ' four are strings, so swapping two still compiles but sends the values under the
+            ' wrong element names.
+            Dim results() As Object = Me.Invoke("EyeAlarmStatus", New Object() {Ocylus, Asset, Alarm, AlarmDate})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub EyeAlarmStatusAsync(ByVal Ocylus As String, ByVal Asset As String, ByVal Alarm As String, ByVal AlarmDate As String)
+            Me.EyeAlarmStatusAsync(Ocylus, Asset, Alarm, AlarmDate, Nothing)
+        End Sub
+        
+        Public Overloads Sub EyeAlarmStatusAsync(ByVal Ocylus As String, ByVal Asset As String, ByVal Alarm As String, ByVal AlarmDate As String, ByVal userState As Object)
+            If (Me.EyeAlarmStatusOperationCompleted Is Nothing) Then
+                Me.EyeAlarmStatusOperationCompleted = AddressOf Me.OnEyeAlarmStatusOperationCompleted
+            End If
+            Me.InvokeAsync("EyeAlarmStatus", New Object() {Ocylus, Asset, Alarm, AlarmDate}, Me.EyeAlarmStatusOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnEyeAlarmStatusOperationCompleted(ByVal arg As Object)
+            If (Not (Me.EyeAlarmStatusCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent EyeAlarmStatusCompleted(Me, New EyeAlarmStatusCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/xTestDatabase", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function xTestDatabase() As String
+            ' New Object(-1) {} is a zero-length array because the operation takes no parameters.
+            ' The request still carries an empty xTestDatabase wrapper element.
+            Dim results() As Object = Me.Invoke("xTestDatabase", New Object(-1) {})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub xTestDatabaseAsync()
+            Me.xTestDatabaseAsync(Nothing)
+        End Sub
+        
+        Public Overloads Sub xTestDatabaseAsync(ByVal userState As Object)
+            If (Me.xTestDatabaseOperationCompleted Is Nothing) Then
+                Me.xTestDatabaseOperationCompleted = AddressOf Me.OnxTestDatabaseOperationCompleted
+            End If
+            Me.InvokeAsync("xTestDatabase", New Object(-1) {}, Me.xTestDatabaseOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnxTestDatabaseOperationCompleted(ByVal arg As Object)
+            If (Not (Me.xTestDatabaseCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent xTestDatabaseCompleted(Me, New xTestDatabaseCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' The SQL text goes to the server exactly as passed, with nothing changed on this side.
+        ''' The whole answer comes back as one string.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/FetchRecords", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function FetchRecords(ByVal SQL As String) As String
+            Dim results() As Object = Me.Invoke("FetchRecords", New Object() {SQL})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub FetchRecordsAsync(ByVal SQL As String)
+            Me.FetchRecordsAsync(SQL, Nothing)
+        End Sub
+        
+        Public Overloads Sub FetchRecordsAsync(ByVal SQL As String, ByVal userState As Object)
+            If (Me.FetchRecordsOperationCompleted Is Nothing) Then
+                Me.FetchRecordsOperationCompleted = AddressOf Me.OnFetchRecordsOperationCompleted
+            End If
+            Me.InvokeAsync("FetchRecords", New Object() {SQL}, Me.FetchRecordsOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFetchRecordsOperationCompleted(ByVal arg As Object)
+            If (Not (Me.FetchRecordsCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent FetchRecordsCompleted(Me, New FetchRecordsCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        ''' <summary>
+        ''' FetchJSON has the same signature as FetchRecords. On this side they differ only in
+        ''' action and element names.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/FetchJSON", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function FetchJSON(ByVal SQL As String) As String
+            Dim results() As Object = Me.Invoke("FetchJSON", New Object() {SQL})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub FetchJSONAsync(ByVal SQL As String)
+            Me.FetchJSONAsync(SQL, Nothing)
+        End Sub
+        
         Public Overloads Sub FetchJSONAsync(ByVal SQL As String, ByVal userState As Object)
             If (Me.FetchJSONOperationCompleted Is Nothing) Then
-                ' The callback delegate is created on the first asynchronous call and reused for
-                ' every later one. Every completion for this operation therefore goes through the
-                ' same handler.
                 Me.FetchJSONOperationCompleted = AddressOf Me.OnFetchJSONOperationCompleted
             End If
-            ' InvokeAsync returns at once. The completion delegate runs later through the
-            ' event-based asynchronous pattern. If the call was started on a Windows Forms UI
-            ' thread, that pattern posts it back to that thread.
             Me.InvokeAsync("FetchJSON", New Object() {SQL}, Me.FetchJSONOperationCompleted, userState)
         End Sub
         
         Private Sub OnFetchJSONOperationCompleted(ByVal arg As Object)
-            ' FetchJSONCompletedEvent is the hidden backing field Visual Basic generates for the
-            ' FetchJSONCompleted event. When no handler is attached, the result, any error and the
-            ' user state are all discarded.
             If (Not (Me.FetchJSONCompletedEvent) Is Nothing) Then
-                ' The protocol always passes InvokeCompletedEventArgs to this callback. The cast
-                ' will throw only if the delegate is wired to some other caller.
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                ' A server fault or a transport failure is passed through in Error rather than
-                ' thrown here. Handlers must check Error and Cancelled before using the result.
-                ' The userState object is handed back unchanged, so it is how callers tell
-                ' overlapping calls apart.
                 RaiseEvent FetchJSONCompleted(Me, New FetchJSONCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
             End If
         End Sub
         
+        ''' <summary>
+        ''' ExecuteCommand also takes SQL text and returns a single String. Nothing in the client
+        ''' distinguishes a query from a command.
+        ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/ExecuteCommand", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function ExecuteCommand(ByVal SQL As String) As String
-            ' Invoke blocks the calling thread until the response arrives or the request times
-            ' out. A SOAP fault from the server is raised as an exception here rather than
-            ' returned.
             Dim results() As Object = Me.Invoke("ExecuteCommand", New Object() {SQL})
-            ' Element 0 of results is always the return value. Under Option Strict Off, a missing
-            ' value becomes Nothing for a String, not an exception.
             Return CType(results(0),String)
         End Function
         
         Public Overloads Sub ExecuteCommandAsync(ByVal SQL As String)
-            ' This overload passes Nothing as userState. Its completion arrives with no marker, so
-            ' it cannot be told apart from other calls started the same way.
             Me.ExecuteCommandAsync(SQL, Nothing)
         End Sub
         
@@ -57,15 +247,10 @@ Namespace SiloService
             If (Me.ExecuteCommandOperationCompleted Is Nothing) Then
                 Me.ExecuteCommandOperationCompleted = AddressOf Me.OnExecuteCommandOperationCompleted
             End If
-            ' The completion for ExecuteCommand is raised through ExecuteCommandCompleted. A
-            ' handler attached to another operation's event never sees it.
             Me.InvokeAsync("ExecuteCommand", New Object() {SQL}, Me.ExecuteCommandOperationCompleted, userState)
         End Sub
         
         Private Sub OnExecuteCommandOperationCompleted(ByVal arg As Object)
-            ' As with every completion handler here, nothing is raised unless a subscriber is
-            ' already attached when the response arrives. Subscribing after the call has finished
-            ' misses that result.
             If (Not (Me.ExecuteCommandCompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
                 RaiseEvent ExecuteCommandCompleted(Me, New ExecuteCommandCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
@@ -73,36 +258,34 @@ Namespace SiloService
         End Sub
         
         ''' <summary>
-        ''' With Literal use and the Wrapped style, each parameter name becomes an XML element name
-        ''' inside the request wrapper. Renaming FilePath, Position, Count or Exception changes the
-        ''' message on the wire. The brackets only escape the identifier, so the element is still
-        ''' named Exception. The byte array comes back as base64 text and is decoded into Byte()
-        ''' here.
+        ''' Position and Count are Long and go out as 64-bit xs:long, so offsets beyond 2 GB are
+        ''' representable. The reply is base64 text decoded into a Byte array, and Exception is an
+        ''' in/out parameter.
         ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/OpenFile", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function OpenFile(ByVal FilePath As String, ByVal Position As Long, ByVal Count As Long, ByRef [Exception] As String) As <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")> Byte()
-            ' Exception goes in the request as well as coming back. Whatever the caller passes is
-            ' sent to the server, and then it is overwritten with the server's value.
-            Dim results() As Object = Me.Invoke("OpenFile", New Object() {FilePath, Position, Count, [Exception]})
-            ' The ByRef Exception argument is read back from results(1). The SOAP response returns
-            ' the method's return value first and then each ByRef parameter in declared order. If
-            ' another ByRef parameter is added before it, this index has to move.
-            [Exception] = CType(results(1),String)
+        Public Function OpenFile(ByVal FilePath As String, ByVal Position As Long, ByVal Count As Long, ByRef Exception As String) As <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")> Byte()
+            ' Exception is sent with its current value as well, because a ByRef parameter appears
+            ' in the request and is read back from the reply.
+            Dim results() As Object = Me.Invoke("OpenFile", New Object() {FilePath, Position, Count, Exception})
+            ' Out values follow the return value in the results array, so results(1) is Exception.
+            ' It is assigned before the bytes are returned.
+            Exception = CType(results(1),String)
             Return CType(results(0),Byte())
         End Function
         
-        Public Overloads Sub OpenFileAsync(ByVal FilePath As String, ByVal Position As Long, ByVal Count As Long, ByVal [Exception] As String)
-            Me.OpenFileAsync(FilePath, Position, Count, [Exception], Nothing)
+        ''' <summary>
+        ''' Here Exception is ByVal, so the text the server sends back is never written into the
+        ''' caller's variable.
+        ''' </summary>
+        Public Overloads Sub OpenFileAsync(ByVal FilePath As String, ByVal Position As Long, ByVal Count As Long, ByVal Exception As String)
+            Me.OpenFileAsync(FilePath, Position, Count, Exception, Nothing)
         End Sub
         
-        Public Overloads Sub OpenFileAsync(ByVal FilePath As String, ByVal Position As Long, ByVal Count As Long, ByVal [Exception] As String, ByVal userState As Object)
+        Public Overloads Sub OpenFileAsync(ByVal FilePath As String, ByVal Position As Long, ByVal Count As Long, ByVal Exception As String, ByVal userState As Object)
             If (Me.OpenFileOperationCompleted Is Nothing) Then
                 Me.OpenFileOperationCompleted = AddressOf Me.OnOpenFileOperationCompleted
             End If
-            ' The asynchronous form takes Exception ByVal, so the caller's variable is never
-            ' updated. The server's value comes back in the completed event args Results, at the
-            ' same index 1 as the blocking form.
-            Me.InvokeAsync("OpenFile", New Object() {FilePath, Position, Count, [Exception]}, Me.OpenFileOperationCompleted, userState)
+            Me.InvokeAsync("OpenFile", New Object() {FilePath, Position, Count, Exception}, Me.OpenFileOperationCompleted, userState)
         End Sub
         
         Private Sub OnOpenFileOperationCompleted(ByVal arg As Object)
@@ -113,12 +296,13 @@ Namespace SiloService
         End Sub
         
         ''' <summary>
-        ''' The three IDs are Double and go out as xs:double. Whole numbers above 2^53
-        ''' (9,007,199,254,740,992) cannot all be represented. For example, 9,007,199,254,740,993
-        ''' arrives as ...992, so very large IDs can silently point at a neighbouring record.
+        ''' The IDs are Double and go out as xs:double. Whole numbers are exact only up to 2^53, so
+        ''' 9007199254740993 would be sent as 9007199254740992.
         ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/ManageDocumentVersion", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function ManageDocumentVersion(ByVal IDDocument As Double, ByVal IDDoc As Double, ByVal IDUser As Double) As String
+            ' IDDocument, IDDoc and IDUser are all Double. Exchanging two of them is not caught at
+            ' compile time and sends each value under the other's element name.
             Dim results() As Object = Me.Invoke("ManageDocumentVersion", New Object() {IDDocument, IDDoc, IDUser})
             Return CType(results(0),String)
         End Function
@@ -166,15 +350,13 @@ Namespace SiloService
         End Sub
         
         ''' <summary>
-        ''' Data is sent as base64 text, which grows the payload by about a third. Every 3 bytes
-        ''' become 4 characters, so a 3,000,000-byte file travels as 4,000,000 characters plus the
-        ''' envelope. Large files therefore hit request-size limits sooner than their raw size
-        ''' suggests.
+        ''' Data is sent base64-encoded inside the request body, at about 4/3 of its size. A
+        ''' 3,000,000-byte file becomes 4,000,000 characters, and the whole array stays in memory
+        ''' while the call runs.
         ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/UpdateFile", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function UpdateFile(ByVal Title As String, <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")> ByVal Data() As Byte, ByVal Extension As String, ByVal IDDoc As Double, ByVal IDUser As Double) As String
-            ' The object array must list the arguments in the same order as the method's
-            ' parameters. The protocol matches them by position, not by name.
+            ' Order is Title, Data, Extension, IDDoc, IDUser, matching the declared parameters.
             Dim results() As Object = Me.Invoke("UpdateFile", New Object() {Title, Data, Extension, IDDoc, IDUser})
             Return CType(results(0),String)
         End Function
@@ -184,8 +366,6 @@ Namespace SiloService
         End Sub
         
         Public Overloads Sub UpdateFileAsync(ByVal Title As String, ByVal Data() As Byte, ByVal Extension As String, ByVal IDDoc As Double, ByVal IDUser As Double, ByVal userState As Object)
-            ' UpdateFile keeps its own completion delegate and event, separate from SaveFile and
-            ' ManageFile. Overlapping uploads of different kinds report through different events.
             If (Me.UpdateFileOperationCompleted Is Nothing) Then
                 Me.UpdateFileOperationCompleted = AddressOf Me.OnUpdateFileOperationCompleted
             End If
@@ -199,6 +379,10 @@ Namespace SiloService
             End If
         End Sub
         
+        ''' <summary>
+        ''' No image bytes are part of this request. Only the two IDs, a title and an extension are
+        ''' sent.
+        ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/SavePhoto", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function SavePhoto(ByVal IDEvent As Double, ByVal IDDocument As Double, ByVal Title As String, ByVal Extension As String) As String
             Dim results() As Object = Me.Invoke("SavePhoto", New Object() {IDEvent, IDDocument, Title, Extension})
@@ -224,8 +408,7 @@ Namespace SiloService
         End Sub
         
         ''' <summary>
-        ''' SaveLog sends the raw bytes under the MachineName element. MachineName is whatever the
-        ''' caller passes, not the local computer name read by this method.
+        ''' The sender is identified only by the MachineName string the caller passes in.
         ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/SaveLog", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function SaveLog(ByVal MachineName As String, <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")> ByVal Data() As Byte, ByVal Extension As String) As String
@@ -252,9 +435,8 @@ Namespace SiloService
         End Sub
         
         ''' <summary>
-        ''' The argument order here is Title, IDDocumentType, Data, Extension, IDUser. UpdateFile
-        ''' takes Title, Data, Extension, IDDoc, IDUser. Data sits in a different position, so the
-        ''' calls cannot be swapped without reordering the arguments.
+        ''' SaveFile takes a document type where UpdateFile takes IDDoc, and Data sits third here
+        ''' rather than second.
         ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/SaveFile", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function SaveFile(ByVal Title As String, ByVal IDDocumentType As Double, <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")> ByVal Data() As Byte, ByVal Extension As String, ByVal IDUser As Double) As String
@@ -281,8 +463,7 @@ Namespace SiloService
         End Sub
         
         ''' <summary>
-        ''' ManageFile identifies the target by IDDocument, while UpdateFile uses IDDoc. Both are
-        ''' Doubles, with the precision limit noted above.
+        ''' Unlike SaveFile and UpdateFile, ManageFile sends no user ID.
         ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/ManageFile", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function ManageFile(ByVal IDDocument As Double, <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")> ByVal Data() As Byte, ByVal Extension As String) As String
@@ -309,8 +490,8 @@ Namespace SiloService
         End Sub
         
         ''' <summary>
-        ''' DeployReport takes the same shape of arguments as SaveLog: a name, base64 data and an
-        ''' extension. The SOAP action decides which operation the server runs.
+        ''' Data is base64-encoded into the request like the other uploads, so report size directly
+        ''' sets request size.
         ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/DeployReport", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function DeployReport(ByVal Title As String, <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")> ByVal Data() As Byte, ByVal Extension As String) As String
@@ -318,6 +499,10 @@ Namespace SiloService
             Return CType(results(0),String)
         End Function
         
+        ''' <summary>
+        ''' Delegates with Nothing as userState, so several deployments may be pending at the same
+        ''' time.
+        ''' </summary>
         Public Overloads Sub DeployReportAsync(ByVal Title As String, ByVal Data() As Byte, ByVal Extension As String)
             Me.DeployReportAsync(Title, Data, Extension, Nothing)
         End Sub
@@ -333,180 +518,6 @@ Namespace SiloService
             If (Not (Me.DeployReportCompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
                 RaiseEvent DeployReportCompleted(Me, New DeployReportCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        ''' <summary>
-        ''' The mobile operations all send Password as an ordinary string element inside the request
-        ''' body, next to the other arguments.
-        ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/mobileFetchRecords", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function mobileFetchRecords(ByVal SQL As String, ByVal Password As String) As String
-            Dim results() As Object = Me.Invoke("mobileFetchRecords", New Object() {SQL, Password})
-            Return CType(results(0),String)
-        End Function
-        
-        Public Overloads Sub mobileFetchRecordsAsync(ByVal SQL As String, ByVal Password As String)
-            Me.mobileFetchRecordsAsync(SQL, Password, Nothing)
-        End Sub
-        
-        Public Overloads Sub mobileFetchRecordsAsync(ByVal SQL As String, ByVal Password As String, ByVal userState As Object)
-            ' Creating the delegate lazily is not synchronised. Two threads starting the first
-            ' call at the same moment may each assign one. Both delegates point to the same
-            ' method, so the outcome is the same.
-            If (Me.mobileFetchRecordsOperationCompleted Is Nothing) Then
-                Me.mobileFetchRecordsOperationCompleted = AddressOf Me.OnmobileFetchRecordsOperationCompleted
-            End If
-            Me.InvokeAsync("mobileFetchRecords", New Object() {SQL, Password}, Me.mobileFetchRecordsOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnmobileFetchRecordsOperationCompleted(ByVal arg As Object)
-            If (Not (Me.mobileFetchRecordsCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent mobileFetchRecordsCompleted(Me, New mobileFetchRecordsCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/mobileFetchAsset", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function mobileFetchAsset(ByVal Ref As String, ByVal Password As String) As String
-            Dim results() As Object = Me.Invoke("mobileFetchAsset", New Object() {Ref, Password})
-            Return CType(results(0),String)
-        End Function
-        
-        Public Overloads Sub mobileFetchAssetAsync(ByVal Ref As String, ByVal Password As String)
-            Me.mobileFetchAssetAsync(Ref, Password, Nothing)
-        End Sub
-        
-        Public Overloads Sub mobileFetchAssetAsync(ByVal Ref As String, ByVal Password As String, ByVal userState As Object)
-            If (Me.mobileFetchAssetOperationCompleted Is Nothing) Then
-                Me.mobileFetchAssetOperationCompleted = AddressOf Me.OnmobileFetchAssetOperationCompleted
-            End If
-            Me.InvokeAsync("mobileFetchAsset", New Object() {Ref, Password}, Me.mobileFetchAssetOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnmobileFetchAssetOperationCompleted(ByVal arg As Object)
-            If (Not (Me.mobileFetchAssetCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent mobileFetchAssetCompleted(Me, New mobileFetchAssetCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        ''' <summary>
-        ''' pythonFetchAsset takes AssetNumber before Ref and Password. mobileFetchAsset starts with
-        ''' Ref. Positional callers must follow each signature separately.
-        ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/pythonFetchAsset", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function pythonFetchAsset(ByVal AssetNumber As String, ByVal Ref As String, ByVal Password As String) As String
-            Dim results() As Object = Me.Invoke("pythonFetchAsset", New Object() {AssetNumber, Ref, Password})
-            Return CType(results(0),String)
-        End Function
-        
-        Public Overloads Sub pythonFetchAssetAsync(ByVal AssetNumber As String, ByVal Ref As String, ByVal Password As String)
-            Me.pythonFetchAssetAsync(AssetNumber, Ref, Password, Nothing)
-        End Sub
-        
-        Public Overloads Sub pythonFetchAssetAsync(ByVal AssetNumber As String, ByVal Ref As String, ByVal Password As String, ByVal userState As Object)
-            If (Me.pythonFetchAssetOperationCompleted Is Nothing) Then
-                Me.pythonFetchAssetOperationCompleted = AddressOf Me.OnpythonFetchAssetOperationCompleted
-            End If
-            Me.InvokeAsync("pythonFetchAsset", New Object() {AssetNumber, Ref, Password}, Me.pythonFetchAssetOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnpythonFetchAssetOperationCompleted(ByVal arg As Object)
-            If (Not (Me.pythonFetchAssetCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent pythonFetchAssetCompleted(Me, New pythonFetchAssetCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        ''' <summary>
-        ''' mobileFetchUsers has Password as its only argument. Its request wrapper therefore
-        ''' carries a single child element.
-        ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/mobileFetchUsers", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function mobileFetchUsers(ByVal Password As String) As String
-            Dim results() As Object = Me.Invoke("mobileFetchUsers", New Object() {Password})
-            Return CType(results(0),String)
-        End Function
-        
-        Public Overloads Sub mobileFetchUsersAsync(ByVal Password As String)
-            Me.mobileFetchUsersAsync(Password, Nothing)
-        End Sub
-        
-        Public Overloads Sub mobileFetchUsersAsync(ByVal Password As String, ByVal userState As Object)
-            If (Me.mobileFetchUsersOperationCompleted Is Nothing) Then
-                Me.mobileFetchUsersOperationCompleted = AddressOf Me.OnmobileFetchUsersOperationCompleted
-            End If
-            ' Every asynchronous overload funnels into the userState version. Any change to how a
-            ' call is started belongs here, not in the shorter overload.
-            Me.InvokeAsync("mobileFetchUsers", New Object() {Password}, Me.mobileFetchUsersOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnmobileFetchUsersOperationCompleted(ByVal arg As Object)
-            If (Not (Me.mobileFetchUsersCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent mobileFetchUsersCompleted(Me, New mobileFetchUsersCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        ''' <summary>
-        ''' HostPosition is the only call here that returns Boolean rather than String.
-        ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/HostPosition", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function HostPosition(ByVal Ref As String, ByVal Longitude As Double, ByVal Latitude As Double, ByVal Speed As Double) As Boolean
-            Dim results() As Object = Me.Invoke("HostPosition", New Object() {Ref, Longitude, Latitude, Speed})
-            ' With Option Strict Off, CType on a Nothing result yields False. An empty response
-            ' therefore looks the same as the server answering False.
-            Return CType(results(0),Boolean)
-        End Function
-        
-        Public Overloads Sub HostPositionAsync(ByVal Ref As String, ByVal Longitude As Double, ByVal Latitude As Double, ByVal Speed As Double)
-            Me.HostPositionAsync(Ref, Longitude, Latitude, Speed, Nothing)
-        End Sub
-        
-        Public Overloads Sub HostPositionAsync(ByVal Ref As String, ByVal Longitude As Double, ByVal Latitude As Double, ByVal Speed As Double, ByVal userState As Object)
-            If (Me.HostPositionOperationCompleted Is Nothing) Then
-                Me.HostPositionOperationCompleted = AddressOf Me.OnHostPositionOperationCompleted
-            End If
-            ' Longitude is sent before Latitude. A caller passing the values in latitude-first
-            ' order would store swapped coordinates without any error.
-            Me.InvokeAsync("HostPosition", New Object() {Ref, Longitude, Latitude, Speed}, Me.HostPositionOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnHostPositionOperationCompleted(ByVal arg As Object)
-            If (Not (Me.HostPositionCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent HostPositionCompleted(Me, New HostPositionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        ''' <summary>
-        ''' IDUser comes first here, ahead of Password, SQL and FieldName. The object array below
-        ''' keeps that same order.
-        ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/mobileFetchList", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function mobileFetchList(ByVal IDUser As Double, ByVal Password As String, ByVal SQL As String, ByVal FieldName As String) As String
-            Dim results() As Object = Me.Invoke("mobileFetchList", New Object() {IDUser, Password, SQL, FieldName})
-            Return CType(results(0),String)
-        End Function
-        
-        Public Overloads Sub mobileFetchListAsync(ByVal IDUser As Double, ByVal Password As String, ByVal SQL As String, ByVal FieldName As String)
-            Me.mobileFetchListAsync(IDUser, Password, SQL, FieldName, Nothing)
-        End Sub
-        
-        Public Overloads Sub mobileFetchListAsync(ByVal IDUser As Double, ByVal Password As String, ByVal SQL As String, ByVal FieldName As String, ByVal userState As Object)
-            If (Me.mobileFetchListOperationCompleted Is Nothing) Then
-                Me.mobileFetchListOperationCompleted = AddressOf Me.OnmobileFetchListOperationCompleted
-            End If
-            Me.InvokeAsync("mobileFetchList", New Object() {IDUser, Password, SQL, FieldName}, Me.mobileFetchListOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnmobileFetchListOperationCompleted(ByVal arg As Object)
-            If (Not (Me.mobileFetchListCompletedEvent) Is Nothing) Then
-                ' Results is forwarded as the raw object array. The typed event args class reads
-                ' the returned string from index 0.
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent mobileFetchListCompleted(Me, New mobileFetchListCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
             End If
         End Sub
         

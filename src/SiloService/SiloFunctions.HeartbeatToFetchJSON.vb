@@ -1,4 +1,9 @@
+Option Strict Off
+Option Explicit On
+
+Imports System
 Imports System.ComponentModel
+Imports System.Web
 Imports System.Web.Services
 Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
@@ -7,6 +12,81 @@ Namespace SiloService
     
     Partial Public Class SiloFunctions
         Inherits SoapHttpClientProtocol
+        
+        ''' <summary>
+        ''' The SOAP action and namespaces must match the service's contract exactly. With wrapped
+        ''' literal style, the parameter name becomes the request element name, so renaming IDAsset
+        ''' changes the message.
+        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/Heartbeat", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function Heartbeat(ByVal IDAsset As Double) As String
+            ' Invoke returns the response parts in order, and the declared return value is element
+            ' 0. If the service returns no value, the cast yields Nothing.
+            Dim results() As Object = Me.Invoke("Heartbeat", New Object() {IDAsset})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub HeartbeatAsync(ByVal IDAsset As Double)
+            ' Passes Nothing as userState, so handlers cannot tell overlapping calls apart.
+            Me.HeartbeatAsync(IDAsset, Nothing)
+        End Sub
+        
+        Public Overloads Sub HeartbeatAsync(ByVal IDAsset As Double, ByVal userState As Object)
+            ' Created lazily so each proxy keeps one delegate for all Heartbeat async calls.
+            If (Me.HeartbeatOperationCompleted Is Nothing) Then
+                Me.HeartbeatOperationCompleted = AddressOf Me.OnHeartbeatOperationCompleted
+            End If
+            Me.InvokeAsync("Heartbeat", New Object() {IDAsset}, Me.HeartbeatOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnHeartbeatOperationCompleted(ByVal arg As Object)
+            ' The hidden event field is Nothing when no handler is attached. The response is then
+            ' dropped without being unwrapped, so an error from the call is never surfaced.
+            If (Not (Me.HeartbeatCompletedEvent) Is Nothing) Then
+                ' InvokeAsync passes the completion callback an InvokeCompletedEventArgs, so this
+                ' cast holds for any call started through this proxy.
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent HeartbeatCompleted(Me, New HeartbeatCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/ActiveViewDevice", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function ActiveViewDevice(ByVal Serial As String) As String
+            Dim results() As Object = Me.Invoke("ActiveViewDevice", New Object() {Serial})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub ActiveViewDeviceAsync(ByVal Serial As String)
+            Me.ActiveViewDeviceAsync(Serial, Nothing)
+        End Sub
+        
+        Public Overloads Sub ActiveViewDeviceAsync(ByVal Serial As String, ByVal userState As Object)
+            If (Me.ActiveViewDeviceOperationCompleted Is Nothing) Then
+                Me.ActiveViewDeviceOperationCompleted = AddressOf Me.OnActiveViewDeviceOperationCompleted
+            End If
+            Me.InvokeAsync("ActiveViewDevice", New Object() {Serial}, Me.ActiveViewDeviceOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnActiveViewDeviceOperationCompleted(ByVal arg As Object)
+            ' As with Heartbeat, a completion with no subscribers is discarded without inspecting
+            ' its result or error.
+            If (Not (Me.ActiveViewDeviceCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent ActiveViewDeviceCompleted(Me, New ActiveViewDeviceCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/ActiveViewPersonRegister", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function ActiveViewPersonRegister(ByVal Serial As String, ByVal Name As String, ByVal Surname As String, ByVal ID As String, ByVal Cell As String, ByVal Mail As String) As String
+            ' The array order must follow the parameter list, because each value is serialized
+            ' under the matching parameter's element name.
+            Dim results() As Object = Me.Invoke("ActiveViewPersonRegister", New Object() {Serial, Name, Surname, ID, Cell, Mail})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub ActiveViewPersonRegisterAsync(ByVal Serial As String, ByVal Name As String, ByVal Surname As String, ByVal ID As String, ByVal Cell As String, ByVal Mail As String)
+            Me.ActiveViewPersonRegisterAsync(Serial, Name, Surname, ID, Cell, Mail, Nothing)
+        End Sub
         
         Public Overloads Sub ActiveViewPersonRegisterAsync(ByVal Serial As String, ByVal Name As String, ByVal Surname As String, ByVal ID As String, ByVal Cell As String, ByVal Mail As String, ByVal userState As Object)
             If (Me.ActiveViewPersonRegisterOperationCompleted Is Nothing) Then
@@ -413,6 +493,35 @@ Namespace SiloService
         
         Public Overloads Sub FetchJSONAsync(ByVal SQL As String)
             Me.FetchJSONAsync(SQL, Nothing)
+        End Sub
+        
+        Public Overloads Sub FetchJSONAsync(ByVal SQL As String, ByVal userState As Object)
+            If (Me.FetchJSONOperationCompleted Is Nothing) Then
+                ' The callback delegate is created on the first asynchronous call and reused for
+                ' every later one. Every completion for this operation therefore goes through the
+                ' same handler.
+                Me.FetchJSONOperationCompleted = AddressOf Me.OnFetchJSONOperationCompleted
+            End If
+            ' InvokeAsync returns at once. The completion delegate runs later through the
+            ' event-based asynchronous pattern. If the call was started on a Windows Forms UI
+            ' thread, that pattern posts it back to that thread.
+            Me.InvokeAsync("FetchJSON", New Object() {SQL}, Me.FetchJSONOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnFetchJSONOperationCompleted(ByVal arg As Object)
+            ' FetchJSONCompletedEvent is the hidden backing field Visual Basic generates for the
+            ' FetchJSONCompleted event. When no handler is attached, the result, any error and the
+            ' user state are all discarded.
+            If (Not (Me.FetchJSONCompletedEvent) Is Nothing) Then
+                ' The protocol always passes InvokeCompletedEventArgs to this callback. The cast
+                ' will throw only if the delegate is wired to some other caller.
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                ' A server fault or a transport failure is passed through in Error rather than
+                ' thrown here. Handlers must check Error and Cancelled before using the result.
+                ' The userState object is handed back unchanged, so it is how callers tell
+                ' overlapping calls apart.
+                RaiseEvent FetchJSONCompleted(Me, New FetchJSONCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
         End Sub
         
     End Class

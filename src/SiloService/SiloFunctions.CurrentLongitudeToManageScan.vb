@@ -13,23 +13,6 @@ Namespace SiloService
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
         '''<remarks/>
-        Private Sub OnCurrentInfoOperationCompleted(ByVal arg As Object)
-            ' CurrentInfoCompletedEvent is the hidden delegate field that Visual Basic creates for
-            ' the CurrentInfoCompleted event. It is Nothing while no handler is attached, and in
-            ' that case the reply is dropped without notice, including any error in
-            ' invokeArgs.Error. Every On...OperationCompleted handler below follows the same rule.
-            If (Not (Me.CurrentInfoCompletedEvent) Is Nothing) Then
-                ' The base class hands this callback an InvokeCompletedEventArgs. Its Results
-                ' array holds the reply values in order, and it carries no usable reply when Error
-                ' is set or Cancelled is True.
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                ' Handlers must check Error and Cancelled before reading the result, because a
-                ' failed or cancelled call still raises this event.
-                RaiseEvent CurrentInfoCompleted(Me, New CurrentInfoCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        '''<remarks/>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/CurrentLongitude", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function CurrentLongitude(ByVal IDAsset As Double) As Double
             ' Invoke blocks the calling thread until the reply arrives or Timeout elapses, which

@@ -8,39 +8,6 @@ Namespace ResponderService
     Partial Public Class SiloFunctions
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
-        ''' <summary>
-        ''' The two arguments are packed in the same order as the RomeoCoords parameters, and
-        ''' userState is returned unchanged to the completion handler.
-        ''' </summary>
-        Public Overloads Sub RomeoCoordsAsync(ByVal HostName As String, ByVal IDSignal As String, ByVal userState As Object)
-            ' The completion delegate is created on the first asynchronous call and kept in the
-            ' field. Every later RomeoCoords call reuses that one delegate instead of allocating a
-            ' new one each time.
-            If (Me.RomeoCoordsOperationCompleted Is Nothing) Then
-                Me.RomeoCoordsOperationCompleted = AddressOf Me.OnRomeoCoordsOperationCompleted
-            End If
-            ' The userState object is passed through untouched and returned as UserState in the
-            ' completion event args. Give each overlapping call its own userState so a handler can
-            ' tell which request finished.
-            Me.InvokeAsync("RomeoCoords", New Object() {HostName, IDSignal}, Me.RomeoCoordsOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnRomeoCoordsOperationCompleted(ByVal arg As Object)
-            ' RomeoCoordsCompletedEvent is the hidden backing field of the RomeoCoordsCompleted
-            ' event, and it is Nothing while no handler is attached. In that case the result of
-            ' the call is discarded, including any error, and nothing is reported anywhere. A
-            ' handler must be attached before the call completes, or the reply is lost.
-            If (Not (Me.RomeoCoordsCompletedEvent) Is Nothing) Then
-                ' The base class always passes an InvokeCompletedEventArgs to this callback, so
-                ' the cast holds for every completion routed through InvokeAsync.
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                ' Results is handed to the typed event args unread, and errors or cancellation
-                ' travel in the same object. A handler should check Error and Cancelled before
-                ' reading the result.
-                RaiseEvent RomeoCoordsCompleted(Me, New RomeoCoordsCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/RomeoStatus", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Sub RomeoStatus(ByVal HostName As String, ByVal IDSignal As String, ByVal Status As String)
             ' The string passed to Invoke must match the name of this method, because the base
@@ -502,6 +469,34 @@ Namespace ResponderService
             ' This overload supplies Nothing as userState and forwards to the three-argument
             ' overload, which adds the userState parameter.
             Me.CalculateETAAsync(IDStructure, IDHost, Nothing)
+        End Sub
+        
+        '''<remarks/>
+        Public Overloads Sub CalculateETAAsync(ByVal IDStructure As Double, ByVal IDHost As Double, ByVal userState As Object)
+            ' The callback delegate is created on the first async call and reused for every later
+            ' call. All pending ceoSubmit, idem and other calls of one kind share it and are told
+            ' apart only by userState.
+            If (Me.CalculateETAOperationCompleted Is Nothing) Then
+                Me.CalculateETAOperationCompleted = AddressOf Me.OnCalculateETAOperationCompleted
+            End If
+            ' The method name string must match a method of this class that carries the SOAP
+            ' attribute. The base class reads the action, namespaces and parameter encoding from
+            ' that method. The array must list the values in that method's parameter order,
+            ' because they are serialized by position.
+            Me.InvokeAsync("CalculateETA", New Object() {IDStructure, IDHost}, Me.CalculateETAOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnCalculateETAOperationCompleted(ByVal arg As Object)
+            ' This tests the hidden backing field of the event. With no handler attached, the
+            ' reply, including any error or cancellation, is dropped and nothing reports it.
+            If (Not (Me.CalculateETACompletedEvent) Is Nothing) Then
+                ' The base class always hands this callback an InvokeCompletedEventArgs, so the
+                ' cast holds for every call started through InvokeAsync.
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                ' On failure or cancellation, invokeArgs.Results may be Nothing. It is passed on
+                ' as is, and the Result property throws before it indexes into it.
+                RaiseEvent CalculateETACompleted(Me, New CalculateETACompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
         End Sub
         
     End Class

@@ -464,6 +464,21 @@ Namespace ResponderService
             Me.InvokeAsync("EyeSwitch", New Object() {IDAlarm, Asset}, Me.EyeSwitchOperationCompleted, userState)
         End Sub
         
+        Private Sub OnEyeSwitchOperationCompleted(ByVal arg As Object)
+            ' EyeSwitchCompletedEvent is the hidden backing field of the EyeSwitchCompleted event.
+            ' It stays Nothing while no handler is attached, so with no subscribers the result is
+            ' dropped and no event arguments are built.
+            If (Not (Me.EyeSwitchCompletedEvent) Is Nothing) Then
+                ' The base class passes an InvokeCompletedEventArgs to the callback given to
+                ' InvokeAsync, so this cast matches every call started through that delegate.
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                ' Error and Cancelled are forwarded unchanged. Handlers must check them before
+                ' using the result, because Results carries nothing useful when the call failed or
+                ' was cancelled.
+                RaiseEvent EyeSwitchCompleted(Me, New EyeSwitchCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
     End Class
     
 End Namespace

@@ -1,77 +1,187 @@
+Option Strict Off
+Option Explicit On
+
+Imports System
 Imports System.ComponentModel
 Imports System.Web.Services
 Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 
-Namespace SiloService
+Namespace ResponderService
     
     Partial Public Class SiloFunctions
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
         
-        ''' <summary>
-        ''' Every operation in this class follows the same pattern: a blocking call, an async
-        ''' overload that passes Nothing as the user state, an async overload that starts the
-        ''' request, and a handler that raises the completed event. This attribute supplies the
-        ''' SOAPAction header and the request namespace. With Literal use and Wrapped style, each
-        ''' argument is sent as a child element named after its parameter, so renaming a parameter
-        ''' changes the XML the service receives.
-        ''' </summary>
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/mobileFetchRecords", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function mobileFetchRecords(ByVal SQL As String, ByVal Password As String) As String
+            Dim results() As Object = Me.Invoke("mobileFetchRecords", New Object() {SQL, Password})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub mobileFetchRecordsAsync(ByVal SQL As String, ByVal Password As String)
+            Me.mobileFetchRecordsAsync(SQL, Password, Nothing)
+        End Sub
+        
+        Public Overloads Sub mobileFetchRecordsAsync(ByVal SQL As String, ByVal Password As String, ByVal userState As Object)
+            If (Me.mobileFetchRecordsOperationCompleted Is Nothing) Then
+                Me.mobileFetchRecordsOperationCompleted = AddressOf Me.OnmobileFetchRecordsOperationCompleted
+            End If
+            Me.InvokeAsync("mobileFetchRecords", New Object() {SQL, Password}, Me.mobileFetchRecordsOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnmobileFetchRecordsOperationCompleted(ByVal arg As Object)
+            If (Not (Me.mobileFetchRecordsCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent mobileFetchRecordsCompleted(Me, New mobileFetchRecordsCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/mobileFetchAsset", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function mobileFetchAsset(ByVal Ref As String, ByVal Password As String) As String
+            Dim results() As Object = Me.Invoke("mobileFetchAsset", New Object() {Ref, Password})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub mobileFetchAssetAsync(ByVal Ref As String, ByVal Password As String)
+            Me.mobileFetchAssetAsync(Ref, Password, Nothing)
+        End Sub
+        
+        Public Overloads Sub mobileFetchAssetAsync(ByVal Ref As String, ByVal Password As String, ByVal userState As Object)
+            If (Me.mobileFetchAssetOperationCompleted Is Nothing) Then
+                Me.mobileFetchAssetOperationCompleted = AddressOf Me.OnmobileFetchAssetOperationCompleted
+            End If
+            Me.InvokeAsync("mobileFetchAsset", New Object() {Ref, Password}, Me.mobileFetchAssetOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnmobileFetchAssetOperationCompleted(ByVal arg As Object)
+            If (Not (Me.mobileFetchAssetCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent mobileFetchAssetCompleted(Me, New mobileFetchAssetCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/pythonFetchAsset", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function pythonFetchAsset(ByVal AssetNumber As String, ByVal Ref As String, ByVal Password As String) As String
+            Dim results() As Object = Me.Invoke("pythonFetchAsset", New Object() {AssetNumber, Ref, Password})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub pythonFetchAssetAsync(ByVal AssetNumber As String, ByVal Ref As String, ByVal Password As String)
+            Me.pythonFetchAssetAsync(AssetNumber, Ref, Password, Nothing)
+        End Sub
+        
+        Public Overloads Sub pythonFetchAssetAsync(ByVal AssetNumber As String, ByVal Ref As String, ByVal Password As String, ByVal userState As Object)
+            If (Me.pythonFetchAssetOperationCompleted Is Nothing) Then
+                Me.pythonFetchAssetOperationCompleted = AddressOf Me.OnpythonFetchAssetOperationCompleted
+            End If
+            Me.InvokeAsync("pythonFetchAsset", New Object() {AssetNumber, Ref, Password}, Me.pythonFetchAssetOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnpythonFetchAssetOperationCompleted(ByVal arg As Object)
+            If (Not (Me.pythonFetchAssetCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent pythonFetchAssetCompleted(Me, New pythonFetchAssetCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/mobileFetchUsers", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function mobileFetchUsers(ByVal Password As String) As String
+            Dim results() As Object = Me.Invoke("mobileFetchUsers", New Object() {Password})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub mobileFetchUsersAsync(ByVal Password As String)
+            Me.mobileFetchUsersAsync(Password, Nothing)
+        End Sub
+        
+        Public Overloads Sub mobileFetchUsersAsync(ByVal Password As String, ByVal userState As Object)
+            If (Me.mobileFetchUsersOperationCompleted Is Nothing) Then
+                Me.mobileFetchUsersOperationCompleted = AddressOf Me.OnmobileFetchUsersOperationCompleted
+            End If
+            Me.InvokeAsync("mobileFetchUsers", New Object() {Password}, Me.mobileFetchUsersOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnmobileFetchUsersOperationCompleted(ByVal arg As Object)
+            If (Not (Me.mobileFetchUsersCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent mobileFetchUsersCompleted(Me, New mobileFetchUsersCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/HostPosition", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function HostPosition(ByVal Ref As String, ByVal Longitude As Double, ByVal Latitude As Double, ByVal Speed As Double) As Boolean
+            Dim results() As Object = Me.Invoke("HostPosition", New Object() {Ref, Longitude, Latitude, Speed})
+            Return CType(results(0),Boolean)
+        End Function
+        
+        Public Overloads Sub HostPositionAsync(ByVal Ref As String, ByVal Longitude As Double, ByVal Latitude As Double, ByVal Speed As Double)
+            Me.HostPositionAsync(Ref, Longitude, Latitude, Speed, Nothing)
+        End Sub
+        
+        Public Overloads Sub HostPositionAsync(ByVal Ref As String, ByVal Longitude As Double, ByVal Latitude As Double, ByVal Speed As Double, ByVal userState As Object)
+            If (Me.HostPositionOperationCompleted Is Nothing) Then
+                Me.HostPositionOperationCompleted = AddressOf Me.OnHostPositionOperationCompleted
+            End If
+            Me.InvokeAsync("HostPosition", New Object() {Ref, Longitude, Latitude, Speed}, Me.HostPositionOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnHostPositionOperationCompleted(ByVal arg As Object)
+            If (Not (Me.HostPositionCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent HostPositionCompleted(Me, New HostPositionCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
+        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/mobileFetchList", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
+        Public Function mobileFetchList(ByVal IDUser As Double, ByVal Password As String, ByVal SQL As String, ByVal FieldName As String) As String
+            Dim results() As Object = Me.Invoke("mobileFetchList", New Object() {IDUser, Password, SQL, FieldName})
+            Return CType(results(0),String)
+        End Function
+        
+        Public Overloads Sub mobileFetchListAsync(ByVal IDUser As Double, ByVal Password As String, ByVal SQL As String, ByVal FieldName As String)
+            Me.mobileFetchListAsync(IDUser, Password, SQL, FieldName, Nothing)
+        End Sub
+        
+        Public Overloads Sub mobileFetchListAsync(ByVal IDUser As Double, ByVal Password As String, ByVal SQL As String, ByVal FieldName As String, ByVal userState As Object)
+            If (Me.mobileFetchListOperationCompleted Is Nothing) Then
+                Me.mobileFetchListOperationCompleted = AddressOf Me.OnmobileFetchListOperationCompleted
+            End If
+            Me.InvokeAsync("mobileFetchList", New Object() {IDUser, Password, SQL, FieldName}, Me.mobileFetchListOperationCompleted, userState)
+        End Sub
+        
+        Private Sub OnmobileFetchListOperationCompleted(ByVal arg As Object)
+            If (Not (Me.mobileFetchListCompletedEvent) Is Nothing) Then
+                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                RaiseEvent mobileFetchListCompleted(Me, New mobileFetchListCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
+            End If
+        End Sub
+        
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/IdentifyHost", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function IdentifyHost(ByVal Ref As String) As Double
-            ' Invoke looks up a method of this class by this name to find its SOAP attribute, so
-            ' the string must match the method name exactly. The object array maps to the
-            ' parameters by position, so it must list them in declaration order. The call blocks
-            ' the calling thread until the response arrives, and a SOAP fault comes back as a
-            ' SoapException.
             Dim results() As Object = Me.Invoke("IdentifyHost", New Object() {Ref})
-            ' results holds the return value first, followed by any out or by-reference
-            ' parameters. No operation here has those, so index 0 is the only entry read.
             Return CType(results(0),Double)
         End Function
         
-        ''' <summary>
-        ''' With no user state, this completion cannot be told apart by userState from other
-        ''' IdentifyHost calls that are still pending.
-        ''' </summary>
         Public Overloads Sub IdentifyHostAsync(ByVal Ref As String)
             Me.IdentifyHostAsync(Ref, Nothing)
         End Sub
         
         Public Overloads Sub IdentifyHostAsync(ByVal Ref As String, ByVal userState As Object)
-            ' The callback delegate is created on first use and reused by every later call of this
-            ' operation.
             If (Me.IdentifyHostOperationCompleted Is Nothing) Then
                 Me.IdentifyHostOperationCompleted = AddressOf Me.OnIdentifyHostOperationCompleted
             End If
-            ' InvokeAsync returns at once. The completion is posted through the synchronization
-            ' context in effect here, so a call started from a form's UI thread raises its
-            ' completed event back on that thread. A non-Nothing userState must not be reused
-            ' while an earlier call with the same state is still pending, because the base class
-            ' rejects the duplicate with an ArgumentException.
             Me.InvokeAsync("IdentifyHost", New Object() {Ref}, Me.IdentifyHostOperationCompleted, userState)
         End Sub
         
         Private Sub OnIdentifyHostOperationCompleted(ByVal arg As Object)
-            ' If no handler is attached, the response is discarded without notice, and so is any
-            ' error it carries.
             If (Not (Me.IdentifyHostCompletedEvent) Is Nothing) Then
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                ' Results, Error, Cancelled and UserState are passed on unchanged from the base
-                ' class arguments.
                 RaiseEvent IdentifyHostCompleted(Me, New IdentifyHostCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
             End If
         End Sub
         
-        ''' <summary>
-        ''' The document bytes travel as a base64Binary element, which adds about a third to the
-        ''' payload: a 3,000,000-byte file is sent as 4,000,000 characters. IDDocumentType and
-        ''' IDUser cross the wire as doubles, so whole-number ids stay exact only up to
-        ''' 9,007,199,254,740,992.
-        ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/DropFile", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function DropFile(ByVal Title As String, ByVal IDDocumentType As Double, <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")> ByVal Data() As Byte, ByVal Extension As String, ByVal IDUser As Double) As String
-            ' The five values must stay in the order Title, IDDocumentType, Data, Extension,
-            ' IDUser to match the signature above.
             Dim results() As Object = Me.Invoke("DropFile", New Object() {Title, IDDocumentType, Data, Extension, IDUser})
             Return CType(results(0),String)
         End Function
@@ -80,10 +190,6 @@ Namespace SiloService
             Me.DropFileAsync(Title, IDDocumentType, Data, Extension, IDUser, Nothing)
         End Sub
         
-        ''' <summary>
-        ''' Data is placed in the argument array as the array itself, and that array is what the
-        ''' request is later built from.
-        ''' </summary>
         Public Overloads Sub DropFileAsync(ByVal Title As String, ByVal IDDocumentType As Double, ByVal Data() As Byte, ByVal Extension As String, ByVal IDUser As Double, ByVal userState As Object)
             If (Me.DropFileOperationCompleted Is Nothing) Then
                 Me.DropFileOperationCompleted = AddressOf Me.OnDropFileOperationCompleted
@@ -98,15 +204,8 @@ Namespace SiloService
             End If
         End Sub
         
-        ''' <summary>
-        ''' Here the asset id is a String, while CurrentInfo takes it as a Double, so a numeric id
-        ''' must be turned into text before this call. Position is an Integer, and its meaning is
-        ''' decided by the service.
-        ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/DropAssetFile", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function DropAssetFile(ByVal Title As String, ByVal IDAsset As String, <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")> ByVal Data() As Byte, ByVal Extension As String, ByVal Position As Integer) As String
-            ' The order Title, IDAsset, Data, Extension, Position must match the signature,
-            ' because the serializer pairs values with parameters by position.
             Dim results() As Object = Me.Invoke("DropAssetFile", New Object() {Title, IDAsset, Data, Extension, Position})
             Return CType(results(0),String)
         End Function
@@ -153,10 +252,6 @@ Namespace SiloService
             End If
         End Sub
         
-        ''' <summary>
-        ''' SaveImage sends only identifiers, a title and an extension. No image bytes are part of
-        ''' this request.
-        ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/SaveImage", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function SaveImage(ByVal IDPhoto As Double, ByVal IDDocument As Double, ByVal Title As String, ByVal Extension As String) As String
             Dim results() As Object = Me.Invoke("SaveImage", New Object() {IDPhoto, IDDocument, Title, Extension})
@@ -181,15 +276,9 @@ Namespace SiloService
             End If
         End Sub
         
-        ''' <summary>
-        ''' The image comes back as base64 and is decoded into a single byte array, so the whole
-        ''' image is held in memory before the method returns.
-        ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/DownloadImage", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function DownloadImage(ByVal IDPhoto As Double, ByVal Extension As String) As <System.Xml.Serialization.XmlElementAttribute(DataType:="base64Binary")> Byte()
             Dim results() As Object = Me.Invoke("DownloadImage", New Object() {IDPhoto, Extension})
-            ' The cast yields the array exactly as the deserializer built it. The length is not
-            ' checked here.
             Return CType(results(0),Byte())
         End Function
         
@@ -211,16 +300,9 @@ Namespace SiloService
             End If
         End Sub
         
-        ''' <summary>
-        ''' CheckMessages, AppState, CheckAlarms and CheckActiveAlarms each take the host name and
-        ''' return an Integer. Every one is a separate round trip, so polling all four costs four
-        ''' requests.
-        ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/CheckMessages", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function CheckMessages(ByVal HostName As String) As Integer
             Dim results() As Object = Me.Invoke("CheckMessages", New Object() {HostName})
-            ' The deserializer already produces the declared Integer type, so this cast only
-            ' changes the static type from Object.
             Return CType(results(0),Integer)
         End Function
         
@@ -266,10 +348,6 @@ Namespace SiloService
             End If
         End Sub
         
-        ''' <summary>
-        ''' CheckAlarms and CheckActiveAlarms are distinct operations with their own SOAPAction, and
-        ''' each returns its own count.
-        ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/CheckAlarms", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function CheckAlarms(ByVal HostName As String) As Integer
             Dim results() As Object = Me.Invoke("CheckAlarms", New Object() {HostName})
@@ -318,12 +396,8 @@ Namespace SiloService
             End If
         End Sub
         
-        ''' <summary>
-        ''' The coordinates come back as a single String. Nothing here parses or checks its format.
-        ''' </summary>
         <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/RomeoCoords", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
         Public Function RomeoCoords(ByVal HostName As String, ByVal IDSignal As String) As String
-            ' HostName must come before IDSignal, matching the parameter order of the signature.
             Dim results() As Object = Me.Invoke("RomeoCoords", New Object() {HostName, IDSignal})
             Return CType(results(0),String)
         End Function
@@ -332,208 +406,37 @@ Namespace SiloService
             Me.RomeoCoordsAsync(HostName, IDSignal, Nothing)
         End Sub
         
+        ''' <summary>
+        ''' The two arguments are packed in the same order as the RomeoCoords parameters, and
+        ''' userState is returned unchanged to the completion handler.
+        ''' </summary>
         Public Overloads Sub RomeoCoordsAsync(ByVal HostName As String, ByVal IDSignal As String, ByVal userState As Object)
+            ' The completion delegate is created on the first asynchronous call and kept in the
+            ' field. Every later RomeoCoords call reuses that one delegate instead of allocating a
+            ' new one each time.
             If (Me.RomeoCoordsOperationCompleted Is Nothing) Then
                 Me.RomeoCoordsOperationCompleted = AddressOf Me.OnRomeoCoordsOperationCompleted
             End If
+            ' The userState object is passed through untouched and returned as UserState in the
+            ' completion event args. Give each overlapping call its own userState so a handler can
+            ' tell which request finished.
             Me.InvokeAsync("RomeoCoords", New Object() {HostName, IDSignal}, Me.RomeoCoordsOperationCompleted, userState)
         End Sub
         
         Private Sub OnRomeoCoordsOperationCompleted(ByVal arg As Object)
+            ' RomeoCoordsCompletedEvent is the hidden backing field of the RomeoCoordsCompleted
+            ' event, and it is Nothing while no handler is attached. In that case the result of
+            ' the call is discarded, including any error, and nothing is reported anywhere. A
+            ' handler must be attached before the call completes, or the reply is lost.
             If (Not (Me.RomeoCoordsCompletedEvent) Is Nothing) Then
+                ' The base class always passes an InvokeCompletedEventArgs to this callback, so
+                ' the cast holds for every completion routed through InvokeAsync.
                 Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
+                ' Results is handed to the typed event args unread, and errors or cancellation
+                ' travel in the same object. A handler should check Error and Cancelled before
+                ' reading the result.
                 RaiseEvent RomeoCoordsCompleted(Me, New RomeoCoordsCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
             End If
-        End Sub
-        
-        ''' <summary>
-        ''' RomeoStatus, AckNotice and AckAlarm return nothing. The blocking form reports failure
-        ''' only by throwing.
-        ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/RomeoStatus", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Sub RomeoStatus(ByVal HostName As String, ByVal IDSignal As String, ByVal Status As String)
-            ' The result array from Invoke is ignored because the operation has no return value.
-            Me.Invoke("RomeoStatus", New Object() {HostName, IDSignal, Status})
-        End Sub
-        
-        Public Overloads Sub RomeoStatusAsync(ByVal HostName As String, ByVal IDSignal As String, ByVal Status As String)
-            Me.RomeoStatusAsync(HostName, IDSignal, Status, Nothing)
-        End Sub
-        
-        Public Overloads Sub RomeoStatusAsync(ByVal HostName As String, ByVal IDSignal As String, ByVal Status As String, ByVal userState As Object)
-            If (Me.RomeoStatusOperationCompleted Is Nothing) Then
-                Me.RomeoStatusOperationCompleted = AddressOf Me.OnRomeoStatusOperationCompleted
-            End If
-            ' All three strings are sent in the order HostName, IDSignal, Status.
-            Me.InvokeAsync("RomeoStatus", New Object() {HostName, IDSignal, Status}, Me.RomeoStatusOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnRomeoStatusOperationCompleted(ByVal arg As Object)
-            If (Not (Me.RomeoStatusCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                ' Operations without a return value raise plain AsyncCompletedEventArgs. These
-                ' carry Error, Cancelled and UserState but no result.
-                RaiseEvent RomeoStatusCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        ''' <summary>
-        ''' AckNotice identifies the notice by a String id. Unlike the checks and fetches, no host
-        ''' name is sent.
-        ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/AckNotice", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Sub AckNotice(ByVal IDNotice As String)
-            Me.Invoke("AckNotice", New Object() {IDNotice})
-        End Sub
-        
-        Public Overloads Sub AckNoticeAsync(ByVal IDNotice As String)
-            Me.AckNoticeAsync(IDNotice, Nothing)
-        End Sub
-        
-        Public Overloads Sub AckNoticeAsync(ByVal IDNotice As String, ByVal userState As Object)
-            If (Me.AckNoticeOperationCompleted Is Nothing) Then
-                Me.AckNoticeOperationCompleted = AddressOf Me.OnAckNoticeOperationCompleted
-            End If
-            Me.InvokeAsync("AckNotice", New Object() {IDNotice}, Me.AckNoticeOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnAckNoticeOperationCompleted(ByVal arg As Object)
-            If (Not (Me.AckNoticeCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent AckNoticeCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        ''' <summary>
-        ''' AckAlarm identifies the alarm only by IDSignal, the same String id that RomeoCoords and
-        ''' RomeoStatus take.
-        ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/AckAlarm", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Sub AckAlarm(ByVal IDSignal As String)
-            Me.Invoke("AckAlarm", New Object() {IDSignal})
-        End Sub
-        
-        Public Overloads Sub AckAlarmAsync(ByVal IDSignal As String)
-            Me.AckAlarmAsync(IDSignal, Nothing)
-        End Sub
-        
-        Public Overloads Sub AckAlarmAsync(ByVal IDSignal As String, ByVal userState As Object)
-            If (Me.AckAlarmOperationCompleted Is Nothing) Then
-                Me.AckAlarmOperationCompleted = AddressOf Me.OnAckAlarmOperationCompleted
-            End If
-            Me.InvokeAsync("AckAlarm", New Object() {IDSignal}, Me.AckAlarmOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnAckAlarmOperationCompleted(ByVal arg As Object)
-            If (Not (Me.AckAlarmCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent AckAlarmCompleted(Me, New System.ComponentModel.AsyncCompletedEventArgs(invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        ''' <summary>
-        ''' FetchAlarms, FetchActiveAlarms and FetchMessages return one String each for the given
-        ''' host name. Any structure inside that string is interpreted by the caller, not here.
-        ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/FetchAlarms", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function FetchAlarms(ByVal HostName As String) As String
-            Dim results() As Object = Me.Invoke("FetchAlarms", New Object() {HostName})
-            Return CType(results(0),String)
-        End Function
-        
-        Public Overloads Sub FetchAlarmsAsync(ByVal HostName As String)
-            Me.FetchAlarmsAsync(HostName, Nothing)
-        End Sub
-        
-        Public Overloads Sub FetchAlarmsAsync(ByVal HostName As String, ByVal userState As Object)
-            If (Me.FetchAlarmsOperationCompleted Is Nothing) Then
-                Me.FetchAlarmsOperationCompleted = AddressOf Me.OnFetchAlarmsOperationCompleted
-            End If
-            Me.InvokeAsync("FetchAlarms", New Object() {HostName}, Me.FetchAlarmsOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnFetchAlarmsOperationCompleted(ByVal arg As Object)
-            If (Not (Me.FetchAlarmsCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent FetchAlarmsCompleted(Me, New FetchAlarmsCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        ''' <summary>
-        ''' FetchActiveAlarms is a separate request from FetchAlarms. The two results are fetched
-        ''' independently and can reflect different moments on the service.
-        ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/FetchActiveAlarms", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function FetchActiveAlarms(ByVal HostName As String) As String
-            Dim results() As Object = Me.Invoke("FetchActiveAlarms", New Object() {HostName})
-            Return CType(results(0),String)
-        End Function
-        
-        Public Overloads Sub FetchActiveAlarmsAsync(ByVal HostName As String)
-            Me.FetchActiveAlarmsAsync(HostName, Nothing)
-        End Sub
-        
-        Public Overloads Sub FetchActiveAlarmsAsync(ByVal HostName As String, ByVal userState As Object)
-            If (Me.FetchActiveAlarmsOperationCompleted Is Nothing) Then
-                Me.FetchActiveAlarmsOperationCompleted = AddressOf Me.OnFetchActiveAlarmsOperationCompleted
-            End If
-            Me.InvokeAsync("FetchActiveAlarms", New Object() {HostName}, Me.FetchActiveAlarmsOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnFetchActiveAlarmsOperationCompleted(ByVal arg As Object)
-            If (Not (Me.FetchActiveAlarmsCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent FetchActiveAlarmsCompleted(Me, New FetchActiveAlarmsCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/FetchMessages", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function FetchMessages(ByVal HostName As String) As String
-            Dim results() As Object = Me.Invoke("FetchMessages", New Object() {HostName})
-            Return CType(results(0),String)
-        End Function
-        
-        Public Overloads Sub FetchMessagesAsync(ByVal HostName As String)
-            Me.FetchMessagesAsync(HostName, Nothing)
-        End Sub
-        
-        Public Overloads Sub FetchMessagesAsync(ByVal HostName As String, ByVal userState As Object)
-            If (Me.FetchMessagesOperationCompleted Is Nothing) Then
-                Me.FetchMessagesOperationCompleted = AddressOf Me.OnFetchMessagesOperationCompleted
-            End If
-            Me.InvokeAsync("FetchMessages", New Object() {HostName}, Me.FetchMessagesOperationCompleted, userState)
-        End Sub
-        
-        Private Sub OnFetchMessagesOperationCompleted(ByVal arg As Object)
-            If (Not (Me.FetchMessagesCompletedEvent) Is Nothing) Then
-                Dim invokeArgs As System.Web.Services.Protocols.InvokeCompletedEventArgs = CType(arg,System.Web.Services.Protocols.InvokeCompletedEventArgs)
-                RaiseEvent FetchMessagesCompleted(Me, New FetchMessagesCompletedEventArgs(invokeArgs.Results, invokeArgs.Error, invokeArgs.Cancelled, invokeArgs.UserState))
-            End If
-        End Sub
-        
-        ''' <summary>
-        ''' The asset id crosses as a double, so whole-number ids stay exact only up to
-        ''' 9,007,199,254,740,992.
-        ''' </summary>
-        <System.Web.Services.Protocols.SoapDocumentMethodAttribute("http://tempuri.org/CurrentInfo", RequestNamespace:="http://tempuri.org/", ResponseNamespace:="http://tempuri.org/", Use:=System.Web.Services.Description.SoapBindingUse.Literal, ParameterStyle:=System.Web.Services.Protocols.SoapParameterStyle.Wrapped)>  _
-        Public Function CurrentInfo(ByVal IDAsset As Double) As String
-            Dim results() As Object = Me.Invoke("CurrentInfo", New Object() {IDAsset})
-            Return CType(results(0),String)
-        End Function
-        
-        Public Overloads Sub CurrentInfoAsync(ByVal IDAsset As Double)
-            Me.CurrentInfoAsync(IDAsset, Nothing)
-        End Sub
-        
-        ''' <summary>
-        ''' As with the other operations, the completion delegate is created once and kept for later
-        ''' calls.
-        ''' </summary>
-        Public Overloads Sub CurrentInfoAsync(ByVal IDAsset As Double, ByVal userState As Object)
-            If (Me.CurrentInfoOperationCompleted Is Nothing) Then
-                Me.CurrentInfoOperationCompleted = AddressOf Me.OnCurrentInfoOperationCompleted
-            End If
-            Me.InvokeAsync("CurrentInfo", New Object() {IDAsset}, Me.CurrentInfoOperationCompleted, userState)
         End Sub
         
     End Class
