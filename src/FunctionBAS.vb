@@ -31,7 +31,7 @@ Module FunctionBAS
     Function RecordsetCreator(SQL As String) As Recordset
         Dim rs As New Recordset
         Dim sXML As String = ""
-        Dim TheKeep As String = SQL
+        Dim PlainSQL As String = SQL
 
         Try
             SQL = EncryptTripleDES(SQL, "<encryption-key>")
@@ -42,8 +42,7 @@ Module FunctionBAS
             sXML = DecryptTripleDES(sXML, "<encryption-key>")
             rs = RecordsetFromXMLString(sXML)
         Catch ex As Exception
-            sXML = sXML
-            Debug.Print("Error A-000: " & ex.Message, TheKeep)
+            Debug.Print("Error A-000: " & ex.Message, PlainSQL)
         End Try
 
         Return rs
@@ -97,7 +96,7 @@ Module FunctionBAS
 #Region "Command"
     Function ExecuteCommand(SQL As String) As String
         ExecuteCommand = ""
-        Dim TheKeep As String = SQL
+        Dim PlainSQL As String = SQL
 
         Try
             SQL = SQL.Replace("NaN", "0")
@@ -114,7 +113,7 @@ Module FunctionBAS
                 End If
             End If
         Catch ex As Exception
-            Debug.Print("Error 5532433: " & ex.Message, TheKeep)
+            Debug.Print("Error 5532433: " & ex.Message, PlainSQL)
             ExecuteCommand = "Error 5532433: " & ex.Message
         End Try
     End Function
@@ -173,11 +172,8 @@ Module FunctionBAS
         End With
 
         Try
-            Dim TheDefine As String = ""
-
             For Each Item In Define
-                TheDefine = Item
-                Dim Data As String() = Split(TheDefine, ":")
+                Dim Data As String() = Split(Item, ":")
 
                 dGrid.Columns.Add(Data(0), Data(1))
 
