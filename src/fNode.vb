@@ -33,18 +33,15 @@ Public Class fNode
     ''' </summary>
     Private Sub fNode_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            Dim ArgFound As Boolean = False
             Dim cArgs() As String = System.Environment.GetCommandLineArgs()
-            If ArgFound = False Then
-                For Each argument As String In cArgs
-                    If argument.Contains("B=") Then
-                        argument = argument.Replace("B=", "")
-                        Dim splits() As String = argument.Split(";"c)
-                        Batch = splits(0)
-                        DoTags = splits(1)
-                    End If
-                Next
-            End If
+            For Each argument As String In cArgs
+                If argument.Contains("B=") Then
+                    argument = argument.Replace("B=", "")
+                    Dim splits() As String = argument.Split(";"c)
+                    Batch = splits(0)
+                    DoTags = splits(1)
+                End If
+            Next
         Catch ex As Exception
 
         End Try
@@ -98,12 +95,8 @@ Public Class fNode
                     Dim APIRST As Recordset = RecordsetCreator(APISQL)
                     If Not APIRST.EOF Then
                         Dim IDKey As Double = APIRST.Fields("IDKey").Value
-                        Dim ClientCode As String = APIRST.Fields("Client").Value
-                        ' These names cross over. ClientID takes the ClientCode column and ClientCode
-                        ' takes the Client column. EventData receives ClientID first, so its
-                        ' ClientCode parameter holds the ClientCode column. Its clientId query string
-                        ' and its WHERE ClientCode updates both rely on that.
-                        Dim ClientID As String = APIRST.Fields("ClientCode").Value
+                        Dim Client As String = APIRST.Fields("Client").Value
+                        Dim ClientCode As String = APIRST.Fields("ClientCode").Value
                         Dim LastAPICall As DateTime = APIRST.Fields("LastAPICall").Value
                         Dim APIKey As String = APIRST.Fields("APIKey").Value
                         Dim SecretKey As String = APIRST.Fields("SecretKey").Value
@@ -116,14 +109,13 @@ Public Class fNode
                         ' its own window from My.Settings.Backlog, so this value shapes only
                         ' APICallV1Async windows.
                         If Startup Then Backlog = -12
-                        Dim StartedRoutine = Now
                         ' EventData is started without Await. It runs only up to its first Await and
                         ' then returns, so APIRST.Close below runs while the request is still
                         ' outstanding. The rest of EventData, including its closing CallRoutine,
                         ' resumes later on the UI thread through the Windows Forms synchronization
                         ' context. Each pass's stack therefore unwinds at the Await instead of
                         ' growing.
-                        Dim MyLoad = EventData(ClientID, ClientCode, LastAPICall, APIKey, SecretKey, IDKey, Backlog)
+                        Dim Fetch = EventData(ClientCode, Client, LastAPICall, APIKey, SecretKey, IDKey, Backlog)
                     Else
                         ' This re-arms every row of the batch at once. The recursive CallRoutine
                         ' runs while Startup is still True, so the first row after the reset also
@@ -161,16 +153,15 @@ Public Class fNode
                 Dim APIRST As Recordset = RecordsetCreator("Select TOP 1 * FROM API WHERE Batch = " & Batch & " AND Ready = 1 ORDER BY IDKey")
                 If Not APIRST.EOF Then
                     Dim IDKey As Double = APIRST.Fields("IDKey").Value
-                    Dim ClientCode As String = APIRST.Fields("Client").Value
-                    Dim ClientID As String = APIRST.Fields("ClientCode").Value
+                    Dim Client As String = APIRST.Fields("Client").Value
+                    Dim ClientCode As String = APIRST.Fields("ClientCode").Value
                     Dim LastAPICall As DateTime = APIRST.Fields("LastAPICall").Value
                     Dim APIKey As String = APIRST.Fields("APIKey").Value
                     Dim SecretKey As String = APIRST.Fields("SecretKey").Value
                     ExecuteCommand("Update API SET Ready = 0 WHERE IDKey = " & IDKey)
                     Dim Backlog As Integer = -1
                     If Startup Then Backlog = -12
-                    Dim StartedRoutine = Now
-                    Dim MyLoad = APICallV1Async(ClientID, LastAPICall, APIKey, SecretKey, IDKey, Backlog)
+                    Dim Fetch = APICallV1Async(ClientCode, LastAPICall, APIKey, SecretKey, IDKey, Backlog)
                 Else
                     ExecuteCommand("Update API SET Ready = 1, Done = 0 WHERE Batch = " & Batch)
                     Startup = False
@@ -405,12 +396,6 @@ Public Class fNode
             Dim options As New RestClientOptions(My.Settings.APIServer) With {.MaxTimeout = 30000}
             Dim restClient As New RestClient(options)
             Dim request As New RestRequest("/api/v1/api-proxy-service/api/registry/site/list?clientId=" & ClientCode)
-            Dim StartCheck As Date = DateAdd(DateInterval.Hour, -24, Now)
-            Dim EndCheck As Date = Now
-            StartCheck = DateAdd(DateInterval.Hour, -2, StartCheck)
-            EndCheck = DateAdd(DateInterval.Hour, -2, EndCheck)
-            Dim dataparm1 As String = Format(StartCheck, "yyyy-MM-ddTHH:mm:ssZ")
-            Dim dataparm2 As String = Format(EndCheck, "yyyy-MM-ddTHH:mm:ssZ")
             request.AddHeader("X-API-KEY", APIKey)
             request.AddHeader("X-API-SECRET", SecretKey)
             Dim response = Await restClient.ExecuteAsync(request)
@@ -447,11 +432,9 @@ Public Class fNode
                 End If
             End If
             If Running Then
-                Dim CS = JArray.Parse(Content)
-                Dim Records = CS.Count
-                Dim RowCount As Integer = 0
+                Dim Rows = JArray.Parse(Content)
                 ' Each site row has its own Try, so a bad row is logged and the loop moves on.
-                For Each Row As JObject In CS
+                For Each Row As JObject In Rows
                     Try
                         Dim ClientID As String = ClientCode
                         Dim CompanyID As String = ""
@@ -570,7 +553,6 @@ Public Class fNode
     ''' </summary>
     Private Async Function DeviceCalls(ClientCode As String, APIKey As String, SecretKey As String, IDKey As Double) As Task
         Try
-            Dim sites As String = ""
             Dim options As New RestClientOptions(My.Settings.APIServer) With {.MaxTimeout = 30000}
             Dim client As New RestClient(options)
             Dim request As New RestRequest("/api/v1/api-proxy-service/api/registry/device/list?clientId=" & ClientCode)
@@ -610,14 +592,11 @@ Public Class fNode
                 End If
             End If
             If Running Then
-                Dim CS = JArray.Parse(Content)
-                Dim Records = CS.Count
-                Dim RowCount As Integer = 0
+                Dim Rows = JArray.Parse(Content)
                 ' There is no per-row Try in this loop. A row missing siteId, id, name,
                 ' serialNumber or imei throws at ToString, and the outer catch abandons the rest
                 ' of the list.
-                For Each Row As JObject In CS
-                    Dim obj = Row
+                For Each Row As JObject In Rows
                     Dim SiteID As String = Row("siteId").ToString
                     Dim ID As String = Row("id").ToString
                     Dim Name As String = Row("name").ToString
@@ -689,11 +668,9 @@ Public Class fNode
                 End If
             End If
             If Running Then
-                Dim CS = JArray.Parse(Content)
-                Dim Records = CS.Count
-                Dim RowCount As Integer = 0
+                Dim Rows = JArray.Parse(Content)
                 ' As with devices, one malformed row ends the whole loop.
-                For Each Row As JObject In CS
+                For Each Row As JObject In Rows
                     Dim SiteID As String = Row("siteId").ToString
                     Dim ID As String = Row("id").ToString
                     Dim Name As String = Row("name").ToString
@@ -719,28 +696,28 @@ Public Class fNode
                                 Dim scheduleJA As JArray = Row("timeTable")("schedule")
                                 For Each tableJO As JObject In scheduleJA
                                     Dim daySchedule As String = tableJO("type").ToString
-                                    Dim scheduleClaJA As JArray = tableJO("timeTablePoints")
-                                    For Each schedulePoint As JObject In scheduleClaJA
-                                        Dim timeTablePoints As String = schedulePoint("startAt").ToString
+                                    Dim pointsJA As JArray = tableJO("timeTablePoints")
+                                    For Each schedulePoint As JObject In pointsJA
+                                        Dim startAt As String = schedulePoint("startAt").ToString
                                         ' duration must be numeric. A missing or non-numeric value
                                         ' makes SqlNumber throw, and the catch below stops the
                                         ' schedule for this route.
                                         Dim duration As String = schedulePoint("duration")
                                         If daySchedule <> "REPEAT" Then
-                                            Dim IDSchedule As Double = RetrieveData("Select IDSchedule FROM RouteScheduling WHERE IDRoute = " & IDRoute & " AND DayName = '" & SqlText(daySchedule) & "' AND Start = '" & SqlText(timeTablePoints) & "'", "IDSchedule", False, False)
+                                            Dim IDSchedule As Double = RetrieveData("Select IDSchedule FROM RouteScheduling WHERE IDRoute = " & IDRoute & " AND DayName = '" & SqlText(daySchedule) & "' AND Start = '" & SqlText(startAt) & "'", "IDSchedule", False, False)
                                             If IDSchedule = 0 Then
-                                                ExecuteCommand("Insert Into RouteScheduling (IDRoute, DayName, Start, Duration) Values (" & IDRoute & ", '" & SqlText(daySchedule) & "', '" & SqlText(timeTablePoints) & "', " & SqlNumber(duration) & ")")
-                                                Feedback("Added scheduled " & Name & " >>> " & daySchedule & " " & timeTablePoints)
+                                                ExecuteCommand("Insert Into RouteScheduling (IDRoute, DayName, Start, Duration) Values (" & IDRoute & ", '" & SqlText(daySchedule) & "', '" & SqlText(startAt) & "', " & SqlNumber(duration) & ")")
+                                                Feedback("Added scheduled " & Name & " >>> " & daySchedule & " " & startAt)
                                             End If
                                         Else
                                             ' The day names are fixed literals, so they go into
                                             ' the SQL without SqlText.
                                             Dim DayNames = {"MONDAY", "TUESDAY", "WEDNESDAY", "THURSDAY", "FRIDAY", "SATURDAY", "SUNDAY"}
                                             For Each day In DayNames
-                                                Dim IDSchedule As Double = RetrieveData("Select IDSchedule FROM RouteScheduling WHERE IDRoute = " & IDRoute & " AND DayName = '" & day & "' AND Start = '" & SqlText(timeTablePoints) & "'", "IDSchedule", False, False)
+                                                Dim IDSchedule As Double = RetrieveData("Select IDSchedule FROM RouteScheduling WHERE IDRoute = " & IDRoute & " AND DayName = '" & day & "' AND Start = '" & SqlText(startAt) & "'", "IDSchedule", False, False)
                                                 If IDSchedule = 0 Then
-                                                    ExecuteCommand("Insert Into RouteScheduling (IDRoute, DayName, Start, Duration) Values (" & IDRoute & ", '" & day & "', '" & SqlText(timeTablePoints) & "', " & SqlNumber(duration) & ")")
-                                                    Feedback("Added scheduled " & Name & " >>> " & day & " " & timeTablePoints)
+                                                    ExecuteCommand("Insert Into RouteScheduling (IDRoute, DayName, Start, Duration) Values (" & IDRoute & ", '" & day & "', '" & SqlText(startAt) & "', " & SqlNumber(duration) & ")")
+                                                    Feedback("Added scheduled " & Name & " >>> " & day & " " & startAt)
                                                 End If
                                             Next
                                         End If
@@ -767,12 +744,10 @@ Public Class fNode
     ''' </summary>
     Private Async Function PatrolData(ClientCode As String, LastAPICall As DateTime, APIKey As String, SecretKey As String, IDKey As Double, Backlog As Integer) As Task
         Try
-            Dim CycleLog As String = ""
 
             Dim StartCheck As Date
             Dim EndCheck As Date
 
-            StartCheck = Now
             EndCheck = Now
             StartCheck = DateAdd(DateInterval.Day, -1, EndCheck)
             ' The window is fixed by the calendar: yesterday 05:00 to today 07:00 local time, 26
@@ -787,7 +762,6 @@ Public Class fNode
 
             Dim StartSearch As String = Format(StartCheck, "yyyy-MM-ddTHH:mm:ssZ")
             Dim EndSearch As String = Format(EndCheck, "yyyy-MM-ddTHH:mm:ssZ")
-            Dim Checked As Date = Now
 
             Dim sourceNames As String = ""
             If DoTags = 0 Then
@@ -804,12 +778,12 @@ Public Class fNode
 
             Dim options As New RestClientOptions(My.Settings.APIServer) With {.MaxTimeout = 30000}
             Dim client As New RestClient(options)
-            Dim Request1 As New RestRequest("/api/v1/api-proxy-service/api/report/patrol?eventRangeStart=" & StartSearch & "&eventRangeEnd=" & EndSearch & "&clientId=" & ClientCode)
-            Request1.AddHeader("X-API-KEY", APIKey)
-            Request1.AddHeader("X-API-SECRET", SecretKey)
-            Dim Response1 = Await client.ExecuteAsync(Request1)
+            Dim request As New RestRequest("/api/v1/api-proxy-service/api/report/patrol?eventRangeStart=" & StartSearch & "&eventRangeEnd=" & EndSearch & "&clientId=" & ClientCode)
+            request.AddHeader("X-API-KEY", APIKey)
+            request.AddHeader("X-API-SECRET", SecretKey)
+            Dim response = Await client.ExecuteAsync(request)
             client.Dispose()
-            Dim Content As String = Response1.Content
+            Dim Content As String = response.Content
             Dim Running As Boolean = True
             Dim Reason As String = "DATA RETRIEVED"
             If Content Is Nothing Then
@@ -851,15 +825,11 @@ Public Class fNode
                 Application.DoEvents()
                 Try
                     Feedback("-----> " & ClientCode & " " & Format(EndCheck, "dd/MM/yyyy HH:mm:ss") & " = " & Math.Abs(Backlog) & " hrs")
-                    Dim JSON As String = Content
-                    Dim CS = JArray.Parse(JSON)
-                    Dim Records = CS.Count
+                    Dim Rows = JArray.Parse(Content)
 
-                    For Each RowCount As JObject In CS
+                    For Each Row As JObject In Rows
                         Captured += 1
                         Dim IDPatrol As Double = 0
-                        Dim obj = RowCount.ToString
-                        Dim jstr As String = ""
                         Dim SiteID As String = ""
                         Dim RouteID As String = ""
                         Dim RouteName As String = ""
@@ -871,8 +841,8 @@ Public Class fNode
                         Dim PatrolEnded As DateTime
 
                         Try
-                            Dim tempStart As String = RowCount("start")
-                            Dim tempEnded As String = RowCount("end")
+                            Dim tempStart As String = Row("start")
+                            Dim tempEnded As String = Row("end")
                             tempStart = tempStart.Replace("T", " ")
                             tempStart = tempStart.Replace("Z", "")
                             ' T and Z are dropped and two hours added, as for events, so
@@ -883,40 +853,40 @@ Public Class fNode
                             tempEnded = tempEnded.Replace("Z", "")
                             PatrolEnded = tempEnded
                             PatrolEnded = DateAdd(DateInterval.Hour, 2, PatrolEnded)
-                            PatrolID = RowCount("patrolId")
+                            PatrolID = Row("patrolId")
 
                             Try
-                                SiteID = RowCount("site")("id")
+                                SiteID = Row("site")("id")
                             Catch ex As Exception
 
                             End Try
 
                             Try
-                                RouteID = RowCount("route")("id")
+                                RouteID = Row("route")("id")
                             Catch ex As Exception
 
                             End Try
 
                             Try
-                                RouteName = RowCount("route")("name")
+                                RouteName = Row("route")("name")
                             Catch ex As Exception
 
                             End Try
 
                             Dim tagArray As JArray
                             Try
-                                tagArray = RowCount("tags")
+                                tagArray = Row("tags")
                             Catch ex As Exception
 
                             End Try
 
                             Try
-                                PatrolTotal = RowCount("totalTags")
+                                PatrolTotal = Row("totalTags")
                             Catch ex As Exception
 
                             End Try
                             Try
-                                PatrolScanned = RowCount("scannedTags")
+                                PatrolScanned = Row("scannedTags")
                             Catch ex As Exception
 
                             End Try
@@ -927,8 +897,8 @@ Public Class fNode
                             If IDRoute > 0 Then
                                 ' The route's site decides whether the patrol is handled at all. A
                                 ' site with no ReportRecipients row is skipped without a log line.
-                                Dim IDSite1 As Double = RetrieveValue("Routes", "IDRoute", "IDSite", IDRoute)
-                                Dim IDReportUnit As Double = RetrieveValue("ReportRecipients", "IDSite", "IDSite", IDSite1)
+                                Dim IDSite As Double = RetrieveValue("Routes", "IDRoute", "IDSite", IDRoute)
+                                Dim IDReportUnit As Double = RetrieveValue("ReportRecipients", "IDSite", "IDSite", IDSite)
                                 If IDReportUnit > 0 Then
                                     ' Patrols are matched on route and the exact start second.
                                     IDPatrol = RetrieveData("Select IDPatrol FROM Patrols WHERE IDRoute = " & IDRoute & " AND PatrolStart = '" & Format(PatrolStart, "yyyy-MM-dd HH:mm:ss") & "'", "IDPatrol", False, False)
@@ -936,47 +906,47 @@ Public Class fNode
                                         Patrols += 1
                                         ExecuteCommand("Update Patrols SET Required = " & PatrolTotal & ", Scanned = " & PatrolScanned & " WHERE IDPatrol = " & IDPatrol)
                                         If tagArray IsNot Nothing Then
-                                            For Each tag2 As JObject In tagArray
-                                                Dim TagName1 As String = ""
-                                                Dim TagStart1 As DateTime = PatrolStart
-                                                Dim TagStatus1 As String = "Not scanned"
+                                            For Each tag As JObject In tagArray
+                                                Dim TagName As String = ""
+                                                Dim TagStart As DateTime = PatrolStart
+                                                Dim TagStatus As String = "Not scanned"
                                                 Try
-                                                    TagName1 = tag2("name")
+                                                    TagName = tag("name")
                                                 Catch ex As Exception
                                                 End Try
                                                 Try
-                                                    TagStatus1 = tag2("status")
+                                                    TagStatus = tag("status")
                                                 Catch ex As Exception
                                                 End Try
                                                 Try
-                                                    Dim arrived As String = tag2("arrived")
+                                                    Dim arrived As String = tag("arrived")
                                                     arrived = arrived.Replace("T", " ")
                                                     arrived = arrived.Replace("Z", "")
 
                                                     ' The arrival time has T and Z removed but gets no
                                                     ' two-hour shift, unlike PatrolStart. If no arrival
                                                     ' time is given, the patrol start is kept.
-                                                    TagStart1 = arrived
+                                                    TagStart = arrived
                                                 Catch ex As Exception
                                                 End Try
                                                 ' An empty status counts as not scanned.
-                                                If TagStatus1 = "" Then TagStatus1 = "Not scanned"
+                                                If TagStatus = "" Then TagStatus = "Not scanned"
                                                 '1. Check that the tag is assigned to the site
-                                                Dim IDTag1 As Double = RetrieveData("Select * FROM SiteTags WHERE IDSite = " & IDSite1 & " AND TagName = '" & CleanString(TagName1, False, False, False) & "'", "IDTag", False, False)
-                                                If IDTag1 = 0 Then
-                                                    If TagName1 <> "" Then
-                                                        ExecuteCommand("Insert Into SiteTags (IDSite, TagName) Values (" & IDSite1 & ", '" & CleanString(TagName1, False, False, False) & "')")
-                                                        IDTag1 = RetrieveData("Select * FROM SiteTags WHERE IDSite = " & IDSite1 & " AND TagName = '" & CleanString(TagName1, False, False, False) & "'", "IDTag", False, False)
-                                                        Feedback("Added tag " & TagName1)
+                                                Dim IDTag As Double = RetrieveData("Select * FROM SiteTags WHERE IDSite = " & IDSite & " AND TagName = '" & CleanString(TagName, False, False, False) & "'", "IDTag", False, False)
+                                                If IDTag = 0 Then
+                                                    If TagName <> "" Then
+                                                        ExecuteCommand("Insert Into SiteTags (IDSite, TagName) Values (" & IDSite & ", '" & CleanString(TagName, False, False, False) & "')")
+                                                        IDTag = RetrieveData("Select * FROM SiteTags WHERE IDSite = " & IDSite & " AND TagName = '" & CleanString(TagName, False, False, False) & "'", "IDTag", False, False)
+                                                        Feedback("Added tag " & TagName)
                                                     End If
                                                 End If
                                                 '2. Check that the tag is recorded on the patrol
-                                                Dim IDScan As Double = RetrieveData("Select IDTags FROM PatrolTags WHERE IDPatrol = " & IDPatrol & " AND IDTag = " & IDTag1, "IDTags", False, False)
+                                                Dim IDScan As Double = RetrieveData("Select IDTags FROM PatrolTags WHERE IDPatrol = " & IDPatrol & " AND IDTag = " & IDTag, "IDTags", False, False)
                                                 If IDScan = 0 Then
                                                     ' ReadStart and ReadEnd both receive the arrival
                                                     ' time.
-                                                    ExecuteCommand("Insert Into PatrolTags (IDPatrol, IDTag, ReadStart, ReadEnd, Status) Values (" & IDPatrol & ", " & IDTag1 & ", '" & Format(TagStart1, "yyyy-MM-dd HH:mm:ss") & "','" & Format(TagStart1, "yyyy-MM-dd HH:mm:ss") & "', '" & CleanString(TagStatus1, False, False, False) & "')")
-                                                    Feedback("Scanned tag " & TagName1)
+                                                    ExecuteCommand("Insert Into PatrolTags (IDPatrol, IDTag, ReadStart, ReadEnd, Status) Values (" & IDPatrol & ", " & IDTag & ", '" & Format(TagStart, "yyyy-MM-dd HH:mm:ss") & "','" & Format(TagStart, "yyyy-MM-dd HH:mm:ss") & "', '" & CleanString(TagStatus, False, False, False) & "')")
+                                                    Feedback("Scanned tag " & TagName)
                                                 End If
                                             Next
                                         End If
@@ -1076,12 +1046,10 @@ Public Class fNode
                 End If
             End If
             If Running Then
-                Dim CS = JArray.Parse(Content)
-                Dim Records = CS.Count
-                Dim RowCount As Integer = 0
+                Dim Rows = JArray.Parse(Content)
                 ' There is no per-row Try here either, so a row missing name, tagIdentifier or id
                 ' ends the loop.
-                For Each Row As JObject In CS
+                For Each Row As JObject In Rows
                     Dim siteID As String = ""
                     Dim Name As String = Row("name").ToString
                     Dim Identifier As String = Row("tagIdentifier").ToString
@@ -1113,7 +1081,6 @@ Public Class fNode
     ''' (Backlog is negative) up to now.
     ''' </summary>
     Private Async Function APICallV1Async(ClientCode As String, LastAPICall As DateTime, APIKey As String, SecretKey As String, IDKey As Double, Backlog As Integer) As Task
-        Dim CycleLog As String = ""
         Try
             Dim StartCheck As Date = LastAPICall
             Dim EndCheck As Date = Now
@@ -1141,12 +1108,12 @@ Public Class fNode
 
             Dim options As New RestClientOptions(My.Settings.APIServer) With {.MaxTimeout = 30000}
             Dim client As New RestClient(options)
-            Dim Request1 As New RestRequest("/api/v1/api-proxy-service/api/report/eventAlarm?eventRangeStart=" & StartSearch & "&eventRangeEnd=" & EndSearch & "&clientId=" & ClientCode & "&sourceNames=" & sourceNames)
-            Request1.AddHeader("X-API-KEY", APIKey)
-            Request1.AddHeader("X-API-SECRET", SecretKey)
-            Dim Response1 = Await client.ExecuteAsync(Request1)
+            Dim request As New RestRequest("/api/v1/api-proxy-service/api/report/eventAlarm?eventRangeStart=" & StartSearch & "&eventRangeEnd=" & EndSearch & "&clientId=" & ClientCode & "&sourceNames=" & sourceNames)
+            request.AddHeader("X-API-KEY", APIKey)
+            request.AddHeader("X-API-SECRET", SecretKey)
+            Dim response = Await client.ExecuteAsync(request)
             client.Dispose()
-            Dim Content As String = Response1.Content
+            Dim Content As String = response.Content
             Dim Running As Boolean = True
             Dim Reason As String = "DATA RETRIEVED"
             If Content Is Nothing Then
@@ -1186,15 +1153,13 @@ Public Class fNode
                 ExecuteCommand("Update API SET LastAPIData = '" & Format(EndCheck, "yyyy-MM-dd HH:mm:ss") & "' WHERE ClientCode = '" & ClientCode & "'")
                 Try
                     Feedback("-----> " & ClientCode & " " & Format(StartCheck, "dd/MM/yyyy HH:mm:ss") & " to " & Format(EndCheck, "dd/MM/yyyy HH:mm:ss"))
-                    Dim CS = JArray.Parse(Content)
-                    Dim Records = CS.Count
+                    Dim Rows = JArray.Parse(Content)
                     Dim Packets As Integer = 0
 
-                    For Each RowCount As JObject In CS
+                    For Each Row As JObject In Rows
                         Packets += 1
-                        Dim obj = RowCount.ToString
+                        Dim obj = Row.ToString
                         Dim Result As String = ""
-                        Dim IDEventType As Double = 0
                         Dim IDClient As Double = 0
                         Dim EventTag As String = ""
                         Dim EventTagName As String = ""
@@ -1206,29 +1171,29 @@ Public Class fNode
                         Dim ClientID As String = ""
                         Dim ClientName As String = ""
                         Dim RowClientCode As String = ""
-                        Dim IDClientCode As String = ""
+                        Dim TenantName As String = ""
                         Dim SiteName As String = ""
 
                         Try
-                            Dim CreationTime As String = RowCount("creationTime")
-                            Dim APIStatus As String = RowCount("receivedByAlarmEventServiceTime")
+                            Dim CreationTime As String = Row("creationTime")
+                            Dim ReceivedTime As String = Row("receivedByAlarmEventServiceTime")
                             CreationTime = CreationTime.Replace("T", " ")
                             CreationTime = CreationTime.Replace("Z", "")
                             Dim CreationDate As DateTime = CreationTime
                             CreationDate = DateAdd(DateInterval.Hour, 2, CreationDate)
-                            APIStatus = APIStatus.Replace("T", " ")
-                            APIStatus = APIStatus.Replace("Z", "")
-                            Dim ReceivedDate As DateTime = APIStatus
+                            ReceivedTime = ReceivedTime.Replace("T", " ")
+                            ReceivedTime = ReceivedTime.Replace("Z", "")
+                            Dim ReceivedDate As DateTime = ReceivedTime
                             ReceivedDate = DateAdd(DateInterval.Hour, 2, ReceivedDate)
 
                             Dim EventType As String = ""
                             Try
-                                EventType = RowCount("deviceEventType")
+                                EventType = Row("deviceEventType")
                             Catch ex As Exception
 
                             End Try
                             Try
-                                If EventType = "" Then EventType = RowCount("eventType")
+                                If EventType = "" Then EventType = Row("eventType")
                             Catch ex As Exception
 
                             End Try
@@ -1236,14 +1201,14 @@ Public Class fNode
                             EventType = EventType.ToUpper
                             If EventType Is Nothing Then
                                 Try
-                                    EventType = RowCount("eventType")
+                                    EventType = Row("eventType")
                                 Catch ex As Exception
 
                                 End Try
                             End If
 
                             Try
-                                RowClientCode = RowCount("clientId")
+                                RowClientCode = Row("clientId")
                             Catch ex As Exception
 
                             End Try
@@ -1251,52 +1216,52 @@ Public Class fNode
                                 If RowClientCode <> "" Then
                                     ' client_name is looked up by the row's clientId. It is used
                                     ' only for the Tenant column of Payloads.
-                                    IDClientCode = RetrieveValue("ImportClientCodes", "client_id", "client_name", RowClientCode)
+                                    TenantName = RetrieveValue("ImportClientCodes", "client_id", "client_name", RowClientCode)
                                 End If
                             Catch ex As Exception
 
                             End Try
 
                             Try
-                                ClientID = RowCount("site")("companyId")
+                                ClientID = Row("site")("companyId")
                             Catch ex As Exception
 
                             End Try
 
                             Try
-                                ClientName = RowCount("site")("companyName")
+                                ClientName = Row("site")("companyName")
                             Catch ex As Exception
 
                             End Try
 
                             Try
-                                DeviceName = RowCount("deviceData")("name")
+                                DeviceName = Row("deviceData")("name")
                             Catch ex As Exception
 
                             End Try
                             Try
-                                DeviceID = RowCount("deviceData")("id")
+                                DeviceID = Row("deviceData")("id")
                             Catch ex As Exception
 
                             End Try
                             Try
-                                DeviceSerial = RowCount("deviceData")("sn")
+                                DeviceSerial = Row("deviceData")("sn")
                             Catch ex As Exception
 
                             End Try
                             Try
-                                GPSPosition = RowCount("deviceData")("gps")
+                                GPSPosition = Row("deviceData")("gps")
                             Catch ex As Exception
 
                             End Try
                             Try
-                                SiteID = RowCount("site")("id")
+                                SiteID = Row("site")("id")
                             Catch ex As Exception
 
                             End Try
 
                             Try
-                                SiteName = RowCount("site")("name")
+                                SiteName = Row("site")("name")
                             Catch ex As Exception
 
                             End Try
@@ -1304,23 +1269,23 @@ Public Class fNode
                             Dim IDTag As Double = 0
                             ' The rfid in tagData is preferred. deviceData.evtData is used only
                             ' when no rfid came with the event.
-                            If RowCount("tagData") IsNot Nothing Then
+                            If Row("tagData") IsNot Nothing Then
                                 Try
-                                    EventTag = RowCount("tagData")("rfid")
+                                    EventTag = Row("tagData")("rfid")
                                 Catch ex As Exception
 
                                 End Try
                                 Try
-                                    EventTagName = RowCount("tagData")("name")
+                                    EventTagName = Row("tagData")("name")
                                 Catch ex As Exception
 
                                 End Try
                             End If
                             Try
-                                If RowCount("deviceData") Is Nothing Then
+                                If Row("deviceData") Is Nothing Then
                                 Else
                                     If EventTag = "" Then
-                                        EventTag = RowCount("deviceData")("evtData")
+                                        EventTag = Row("deviceData")("evtData")
                                     End If
                                 End If
                             Catch ex As Exception
@@ -1333,7 +1298,7 @@ Public Class fNode
                             Dim IDAsset As Double = 0
                             If SiteID <> "" Then IDSite = RetrieveValue("Sites", "[Site id]", "IDSite", SiteID)
                             Try
-                                SiteName = RowCount("site")("name")
+                                SiteName = Row("site")("name")
                             Catch ex As Exception
 
                             End Try
@@ -1491,11 +1456,11 @@ Public Class fNode
                         If Result.ToUpper.Contains("UNKNOWN") Then
                             If Result.ToUpper.Contains("SITE") AndAlso SiteID <> "" Then
                                 Dim IDPayload As Double = RetrieveData("Select * FROM Payloads WHERE SiteID = '" & SqlText(SiteID) & "' AND Result = 'Unknown site'", "IDPayload", False, False)
-                                If IDPayload = 0 Then ExecuteCommand("Insert Into Payloads (TenantID, Tenant, ClientID, Client, SiteID, Site, AssetID, Serial, Asset, Raw, Result) Values ('" & ClientCode & "', '" & CleanString(IDClientCode, False, False, False) & "', '" & CleanString(ClientID, False, False, False) & "','" & CleanString(ClientName, False, False, False) & "', '" & CleanString(SiteID, False, False, False) & "','" & CleanString(SiteName, False, False, False) & "','" & CleanString(DeviceID, False, False, False) & "','" & CleanString(DeviceSerial, False, False, False) & "','" & CleanString(DeviceName, False, False, False) & "','" & CleanString(obj, False, False, False) & "','" & CleanString(Result, False, False, False) & "')")
+                                If IDPayload = 0 Then ExecuteCommand("Insert Into Payloads (TenantID, Tenant, ClientID, Client, SiteID, Site, AssetID, Serial, Asset, Raw, Result) Values ('" & ClientCode & "', '" & CleanString(TenantName, False, False, False) & "', '" & CleanString(ClientID, False, False, False) & "','" & CleanString(ClientName, False, False, False) & "', '" & CleanString(SiteID, False, False, False) & "','" & CleanString(SiteName, False, False, False) & "','" & CleanString(DeviceID, False, False, False) & "','" & CleanString(DeviceSerial, False, False, False) & "','" & CleanString(DeviceName, False, False, False) & "','" & CleanString(obj, False, False, False) & "','" & CleanString(Result, False, False, False) & "')")
                             End If
                             If Result.ToUpper.Contains("ASSET") AndAlso SiteID <> "" Then
                                 Dim IDPayload As Double = RetrieveData("Select * FROM Payloads WHERE SiteID = '" & SqlText(SiteID) & "' AND Result = 'Unknown asset'", "IDPayload", False, False)
-                                If IDPayload = 0 Then ExecuteCommand("Insert Into Payloads (TenantID, Tenant, ClientID, Client, SiteID, Site, AssetID, Serial, Asset, Raw, Result) Values ('" & ClientCode & "', '" & CleanString(IDClientCode, False, False, False) & "', '" & CleanString(ClientID, False, False, False) & "','" & CleanString(ClientName, False, False, False) & "', '" & CleanString(SiteID, False, False, False) & "','" & CleanString(SiteName, False, False, False) & "','" & CleanString(DeviceID, False, False, False) & "','" & CleanString(DeviceSerial, False, False, False) & "','" & CleanString(DeviceName, False, False, False) & "','" & CleanString(obj, False, False, False) & "','" & CleanString(Result, False, False, False) & "')")
+                                If IDPayload = 0 Then ExecuteCommand("Insert Into Payloads (TenantID, Tenant, ClientID, Client, SiteID, Site, AssetID, Serial, Asset, Raw, Result) Values ('" & ClientCode & "', '" & CleanString(TenantName, False, False, False) & "', '" & CleanString(ClientID, False, False, False) & "','" & CleanString(ClientName, False, False, False) & "', '" & CleanString(SiteID, False, False, False) & "','" & CleanString(SiteName, False, False, False) & "','" & CleanString(DeviceID, False, False, False) & "','" & CleanString(DeviceSerial, False, False, False) & "','" & CleanString(DeviceName, False, False, False) & "','" & CleanString(obj, False, False, False) & "','" & CleanString(Result, False, False, False) & "')")
                             End If
                         End If
                     Next
@@ -1528,13 +1493,11 @@ Public Class fNode
     ''' success or failure, which keeps the chain of passes going.
     ''' </summary>
     Private Async Function EventData(ClientCode As String, APIName As String, LastAPICall As DateTime, APIKey As String, SecretKey As String, IDKey As Double, Backlog As Integer) As Task
-        Dim CycleLog As String = ""
         Try
             Dim StartCheck As Date = LastAPICall
             Dim EndCheck As Date = Now
             ' Example: with Backlog set to 30 at 14:30, the window is 14:00 to 14:30 local time.
             StartCheck = DateAdd(DateInterval.Minute, -My.Settings.Backlog, EndCheck)
-            Dim Checked As Date = Now
             Feedback("Calling " & IDKey & vbTab & ClientCode & vbTab & APIName & " = " & Format(StartCheck, "yyyy-MM-dd HH:mm:ss") & " to " & Format(EndCheck, "yyyy-MM-dd HH:mm:ss"))
             ' The query times carry a Z suffix, and local time is treated as a fixed two hours
             ' ahead of it. So 14:00 local goes out as 12:00:00Z. The offset ignores daylight
@@ -1565,12 +1528,12 @@ Public Class fNode
             ' MaxTimeout is in milliseconds, so 30000 allows each request 30 seconds.
             Dim options As New RestClientOptions(My.Settings.APIServer) With {.MaxTimeout = 30000}
             Dim client As New RestClient(options)
-            Dim Request1 As New RestRequest("/api/v1/api-proxy-service/api/report/eventAlarm?eventRangeStart=" & StartSearch & "&eventRangeEnd=" & EndSearch & "&clientId=" & ClientCode & "&sourceNames=" & sourceNames)
-            Request1.AddHeader("X-API-KEY", APIKey)
-            Request1.AddHeader("X-API-SECRET", SecretKey)
-            Dim Response1 = Await client.ExecuteAsync(Request1)
+            Dim request As New RestRequest("/api/v1/api-proxy-service/api/report/eventAlarm?eventRangeStart=" & StartSearch & "&eventRangeEnd=" & EndSearch & "&clientId=" & ClientCode & "&sourceNames=" & sourceNames)
+            request.AddHeader("X-API-KEY", APIKey)
+            request.AddHeader("X-API-SECRET", SecretKey)
+            Dim response = Await client.ExecuteAsync(request)
             client.Dispose()
-            Dim Content As String = Response1.Content
+            Dim Content As String = response.Content
             Dim Running As Boolean = True
             Dim Reason As String = "DATA RETRIEVED"
             If Content Is Nothing Then
@@ -1621,29 +1584,23 @@ Public Class fNode
                 Application.DoEvents()
                 Try
                     Feedback("-----> " & ClientCode & " " & Format(EndCheck, "dd/MM/yyyy HH:mm:ss") & " = " & Math.Abs(My.Settings.Backlog) & " min")
-                    Dim JSON As String = Content
 
-                    Dim CS = JArray.Parse(JSON)
-                    Dim Records = CS.Count
+                    Dim Rows = JArray.Parse(Content)
 
-                    For Each RowCount As JObject In CS
+                    For Each Row As JObject In Rows
                         CaseCount += 1
-                        Dim obj = RowCount.ToString
-                        Dim jstr As String = ""
-                        Dim IDEventType As Double = 0
-                        Dim IDAlertType As Double = 0
                         Dim EventTag As String = ""
                         Dim EventTagName As String = ""
                         Dim DeviceName As String = ""
                         Dim DeviceID As String = ""
                         Dim DeviceSerial As String = ""
-                        Dim IDCell As String = ""
+                        Dim Phone As String = ""
                         Dim SiteID As String = ""
                         Dim GPSPosition As String = ""
                         Dim ClientID As String = ""
                         Dim ClientName As String = ""
                         Dim RowClientCode As String = ""
-                        Dim IDClientCode As String = ""
+                        Dim TenantName As String = ""
                         Dim SiteName As String = ""
                         Dim Legacy As String = ""
                         Dim Longitude As String = "0"
@@ -1654,99 +1611,97 @@ Public Class fNode
                             ' Dropping T and Z leaves date and time text that the implicit String
                             ' to Date conversion parses. Adding two hours turns it back into local
                             ' time, matching the request window.
-                            Dim CreationTime As String = RowCount("creationTime")
-                            Dim APIStatus As String = RowCount("receivedByAlarmEventServiceTime")
+                            Dim CreationTime As String = Row("creationTime")
+                            Dim ReceivedTime As String = Row("receivedByAlarmEventServiceTime")
                             CreationTime = CreationTime.Replace("T", " ")
                             CreationTime = CreationTime.Replace("Z", "")
                             Dim CreationDate As DateTime = CreationTime
                             CreationDate = DateAdd(DateInterval.Hour, 2, CreationDate)
-                            APIStatus = APIStatus.Replace("T", " ")
-                            APIStatus = APIStatus.Replace("Z", "")
-                            Dim ReceivedDate As DateTime = APIStatus
+                            ReceivedTime = ReceivedTime.Replace("T", " ")
+                            ReceivedTime = ReceivedTime.Replace("Z", "")
+                            Dim ReceivedDate As DateTime = ReceivedTime
                             ReceivedDate = DateAdd(DateInterval.Hour, 2, ReceivedDate)
 
                             Dim EventType As String = ""
                             Try
-                                EventType = RowCount("deviceEventType")
+                                EventType = Row("deviceEventType")
                             Catch ex As Exception
 
                             End Try
 
                             Try
-                                If EventType = "" Then EventType = RowCount("eventType")
+                                If EventType = "" Then EventType = Row("eventType")
                             Catch ex As Exception
 
                             End Try
 
-                            Legacy = RowCount("eventId")
+                            Legacy = Row("eventId")
 
                             EventType = EventType.ToUpper
                             If EventType Is Nothing Then
                                 Try
-                                    EventType = RowCount("eventType")
+                                    EventType = Row("eventType")
                                 Catch ex As Exception
 
                                 End Try
                             End If
 
                             Try
-                                RowClientCode = RowCount("clientId")
+                                RowClientCode = Row("clientId")
                             Catch ex As Exception
 
                             End Try
                             Try
                                 If RowClientCode <> "" Then
-                                    IDClientCode = RetrieveValue("ImportClientCodes", "client_id", "client_name", RowClientCode)
+                                    TenantName = RetrieveValue("ImportClientCodes", "client_id", "client_name", RowClientCode)
                                 End If
                             Catch ex As Exception
 
                             End Try
 
                             Try
-                                ClientID = RowCount("site")("companyId")
+                                ClientID = Row("site")("companyId")
                             Catch ex As Exception
 
                             End Try
 
                             Try
-                                ClientName = RowCount("site")("companyName")
+                                ClientName = Row("site")("companyName")
                             Catch ex As Exception
 
                             End Try
 
                             Try
-                                DeviceName = RowCount("deviceData")("name")
+                                DeviceName = Row("deviceData")("name")
                             Catch ex As Exception
 
                             End Try
                             Try
-                                DeviceID = RowCount("deviceData")("id")
+                                DeviceID = Row("deviceData")("id")
                             Catch ex As Exception
 
                             End Try
                             Try
-                                DeviceSerial = RowCount("deviceData")("sn")
+                                DeviceSerial = Row("deviceData")("sn")
                             Catch ex As Exception
 
                             End Try
                             Try
-                                GPSPosition = RowCount("deviceData")("gps")
+                                GPSPosition = Row("deviceData")("gps")
                                 ' The GPS text is split on spaces. Token 1 is read as yyyyMMdd,
                                 ' token 2 is the time, and token 3 holds latitude,longitude. Left
-                                ' 4 gives the year and Right 4 gives MMdd. d then takes the first
-                                ' two digits, which are the month, and m takes the last two, which
-                                ' are the day. So t comes out in year-month-day order despite the
-                                ' names. No two-hour shift is applied here.
+                                ' 4 gives the year and Right 4 gives MMdd, whose first two digits
+                                ' are the month and last two the day. No two-hour shift is applied
+                                ' here.
                                 If GPSPosition <> "" Then
                                     Dim gpsArr() As String = GPSPosition.Split(" "c)
                                     Dim gpsLocation() As String = gpsArr(3).Split(","c)
                                     Dim gpsDate As String = gpsArr(1)
                                     Dim y As String = Strings.Left(gpsDate, 4)
-                                    Dim m As String = Strings.Right(gpsDate, 4)
-                                    Dim d As String = Strings.Left(m, 2)
-                                    m = Strings.Right(m, 2)
-                                    Dim t = y & "-" & d & "-" & m & " " & gpsArr(2)
-                                    PositionDate = t
+                                    gpsDate = Strings.Right(gpsDate, 4)
+                                    Dim m As String = Strings.Left(gpsDate, 2)
+                                    Dim d As String = Strings.Right(gpsDate, 2)
+                                    PositionDate = y & "-" & m & "-" & d & " " & gpsArr(2)
                                     Latitude = gpsLocation(0)
                                     Longitude = gpsLocation(1)
                                 End If
@@ -1757,44 +1712,43 @@ Public Class fNode
                                 Debug.Print(ex.Message)
                             End Try
                             Try
-                                SiteID = RowCount("site")("id")
+                                SiteID = Row("site")("id")
                             Catch ex As Exception
 
                             End Try
 
                             Try
-                                SiteName = RowCount("site")("name")
+                                SiteName = Row("site")("name")
                             Catch ex As Exception
 
                             End Try
 
                             Try
-                                IDCell = RowCount("deviceData")("phoneNumber")
-                                If IDCell <> "" Then
-                                    ExecuteCommand("Update Assets SET Cell = '" & CleanString(IDCell, False, False, False) & "' WHERE Serial = NULLIF('" & CleanString(DeviceSerial, False, False, False) & "', '') OR [Device id] = " & If(DeviceID = "", "NULL", SqlNumber(DeviceID)))
+                                Phone = Row("deviceData")("phoneNumber")
+                                If Phone <> "" Then
+                                    ExecuteCommand("Update Assets SET Cell = '" & CleanString(Phone, False, False, False) & "' WHERE Serial = NULLIF('" & CleanString(DeviceSerial, False, False, False) & "', '') OR [Device id] = " & If(DeviceID = "", "NULL", SqlNumber(DeviceID)))
                                 End If
                             Catch ex As Exception
 
                             End Try
 
-                            Dim IDTag1 As Double = 0
-                            If RowCount("tagData") IsNot Nothing Then
+                            If Row("tagData") IsNot Nothing Then
                                 Try
-                                    EventTag = RowCount("tagData")("rfid")
+                                    EventTag = Row("tagData")("rfid")
                                 Catch ex As Exception
 
                                 End Try
                                 Try
-                                    EventTagName = RowCount("tagData")("name")
+                                    EventTagName = Row("tagData")("name")
                                 Catch ex As Exception
 
                                 End Try
                             End If
                             Try
-                                If RowCount("deviceData") Is Nothing Then
+                                If Row("deviceData") Is Nothing Then
                                 Else
                                     If EventTag = "" Then
-                                        EventTag = RowCount("deviceData")("evtData")
+                                        EventTag = Row("deviceData")("evtData")
                                     End If
                                 End If
                             Catch ex As Exception
